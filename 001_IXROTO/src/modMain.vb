@@ -30,7 +30,7 @@ Module modMain
     '///////////////////////////////////////////////////////////////////////////////////////////////////
     ' GLOBAL OPTION
 
-    Public APP_Path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+    Public APP_Path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().Location)
     Public g_sProjectName As String = "IXROTO_LC"
     Public g_sVersion As String = "Ver. 2.22.150"
     ''' <summary>
@@ -172,7 +172,7 @@ Module modMain
 
 
 
-    Public print As PrinterDLL_Net.Printer
+    Public print As New PrinterDLL_Net.Printer
 
     '///////////////////////////////////////////////////////////////////////////////////////////////////
     Public Sub FormInit(ByVal frm As System.Windows.Forms.Form)

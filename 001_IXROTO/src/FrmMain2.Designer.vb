@@ -1,0 +1,55 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmMain2
+    Inherits System.Windows.Forms.Form
+
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LblTitle = New System.Windows.Forms.Label
+        Me.BtnExit = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'LblTitle
+        '
+        Me.LblTitle.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.LblTitle.Location = New System.Drawing.Point(8, 4)
+        Me.LblTitle.Name = "LblTitle"
+        Me.LblTitle.Size = New System.Drawing.Size(224, 26)
+        Me.LblTitle.Text = "메인 메뉴"
+        Me.LblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'BtnExit
+        '
+        Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnExit.Location = New System.Drawing.Point(124, 218)
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.Size = New System.Drawing.Size(108, 40)
+        Me.BtnExit.TabIndex = 9
+        Me.BtnExit.Text = "종료"
+        '
+        'FrmMain2
+        '
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(240, 268)
+        Me.Controls.Add(Me.LblTitle)
+        Me.Controls.Add(Me.BtnExit)
+        Me.MaximizeBox = False
+        Me.Name = "FrmMain2"
+        Me.Text = "IXROTO"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+End Class

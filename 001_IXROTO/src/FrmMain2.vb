@@ -1,0 +1,46 @@
+Imports System.Data.SqlServerCe
+
+Public Class FrmMain2
+
+    Private Sub FrmMain2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            Call FormInit(Me)
+            If Not System.IO.File.Exists(APP_Path & "\DBS\dbMain.sdf") Then
+                Call CreateDataBase()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, g_sProjectName)
+        End Try
+
+        ' 로그인하지 않으면 프로그램을 끝낸다.
+        If FrmLogin.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+            Me.Close()
+            Exit Sub
+        End If
+        LblTitle.Text = g_sUsernm
+    End Sub
+
+    ''' <summary>
+    ''' Creates the local database from the schema script shipped in the program.
+    ''' </summary>
+    Public Sub CreateDataBase()
+        Dim sScript As String
+
+        System.IO.Directory.CreateDirectory(APP_Path & "\DBS")
+        Dim engine As New SqlCeEngine(DBConnectString())
+        engine.CreateDatabase()
+        Using reader As New System.IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("IXROTO.dbMain.sql"))
+            sScript = reader.ReadToEnd()
+        End Using
+        For Each sSQL As String In sScript.Split(";"c)
+            If Trim(sSQL) <> "" Then
+                SQLEXECUTE(sSQL)
+            End If
+        Next
+    End Sub
+
+    Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
+        Me.Close()
+    End Sub
+
+End Class
