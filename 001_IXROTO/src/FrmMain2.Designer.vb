@@ -23,7 +23,7 @@ Partial Class FrmMain2
         'LblTitle
         '
         Me.LblTitle.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Bold)
-        Me.LblTitle.Location = New System.Drawing.Point(8, 4)
+        Me.LblTitle.Location = New System.Drawing.Point(8, 28)
         Me.LblTitle.Name = "LblTitle"
         Me.LblTitle.Size = New System.Drawing.Size(224, 26)
         Me.LblTitle.Text = "메인 메뉴"
@@ -32,7 +32,7 @@ Partial Class FrmMain2
         'BtnExit
         '
         Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
-        Me.BtnExit.Location = New System.Drawing.Point(124, 218)
+        Me.BtnExit.Location = New System.Drawing.Point(124, 232)
         Me.BtnExit.Name = "BtnExit"
         Me.BtnExit.Size = New System.Drawing.Size(108, 40)
         Me.BtnExit.TabIndex = 9
@@ -41,7 +41,7 @@ Partial Class FrmMain2
         'FrmMain2
         '
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(240, 268)
+        Me.ClientSize = New System.Drawing.Size(240, 296)
         Me.Controls.Add(Me.LblTitle)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
