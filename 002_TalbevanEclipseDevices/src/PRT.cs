@@ -38,6 +38,7 @@ namespace Talbevan.Eclipse.Devices
     /// </summary>
     public enum TextStyle
     {
+        Normal = 0,
         TEXT_FONT_NORMAL = 0,
         TEXT_FONT_A = 0,
         TEXT_FONT_B = 0x01,
