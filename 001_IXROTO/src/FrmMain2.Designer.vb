@@ -17,6 +17,7 @@ Partial Class FrmMain2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.LblTitle = New System.Windows.Forms.Label
+        Me.BtnBcode = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -28,6 +29,15 @@ Partial Class FrmMain2
         Me.LblTitle.Size = New System.Drawing.Size(224, 26)
         Me.LblTitle.Text = "메인 메뉴"
         Me.LblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'BtnBcode
+        '
+        Me.BtnBcode.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnBcode.Location = New System.Drawing.Point(124, 188)
+        Me.BtnBcode.Name = "BtnBcode"
+        Me.BtnBcode.Size = New System.Drawing.Size(108, 40)
+        Me.BtnBcode.TabIndex = 7
+        Me.BtnBcode.Text = "스캐너"
         '
         'BtnExit
         '
@@ -43,6 +53,7 @@ Partial Class FrmMain2
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(240, 296)
         Me.Controls.Add(Me.LblTitle)
+        Me.Controls.Add(Me.BtnBcode)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
         Me.Name = "FrmMain2"
@@ -51,5 +62,6 @@ Partial Class FrmMain2
 
     End Sub
     Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents BtnBcode As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

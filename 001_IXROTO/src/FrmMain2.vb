@@ -39,6 +39,12 @@ Public Class FrmMain2
         Next
     End Sub
 
+    Private Sub BtnBcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBcode.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmBcode
+        frm.Show()
+    End Sub
+
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Me.Close()
     End Sub

@@ -783,7 +783,7 @@ Module modMain
 
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 ' Maximum equals the last index the loop uses, so Value = i reaches Maximum on the
                 ' last row.
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
@@ -860,7 +860,7 @@ Module modMain
 
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -925,7 +925,7 @@ Module modMain
 
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1109,7 +1109,7 @@ Module modMain
                 SQLText = SQLText & "DELETE FROM options_pc "
                 SQLEXECUTE(SQLText)
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
 
                 FrmLogin.ProgressBar1.Visible = True
@@ -1163,7 +1163,7 @@ Module modMain
                 SQLText = SQLText & "DELETE FROM local_user "
                 SQLEXECUTE(SQLText)
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To strArr.Length - 2
 
@@ -1216,7 +1216,7 @@ Module modMain
                 SQLText = SQLText & "DELETE FROM crcard "
                 SQLEXECUTE(SQLText)
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To strArr.Length - 2
 
@@ -1274,7 +1274,7 @@ Module modMain
                 SQLText = SQLText & "DELETE FROM bankbook "
                 SQLEXECUTE(SQLText)
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To strArr.Length - 2
 
@@ -1335,7 +1335,7 @@ Module modMain
                 End If
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1428,7 +1428,7 @@ Module modMain
                 SQLText = SQLText & "DELETE FROM storehouse "
                 SQLEXECUTE(SQLText)
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
 
                 For i As Integer = 0 To strArr.Length - 2
 
@@ -1482,7 +1482,7 @@ Module modMain
                     SQLEXECUTE(SQLText)
                 End If
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1567,7 +1567,7 @@ Module modMain
                 End If
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1636,7 +1636,7 @@ Module modMain
                 End If
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1705,7 +1705,7 @@ Module modMain
 
                 NewArr = Nothing
 
-                strArr = tmp.Substring(1, tmp.Length - 1).Split(vbCrLf)
+                strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
                 FrmLogin.ProgressBar1.Visible = True
 
