@@ -485,11 +485,15 @@ Partial Public Class FrmMain
         End Select
 
         ' The value returned by Init_Printer is passed straight back to the caller.
-        RetVal = Init_Printer(myPort, myRate, True)
+        RetVal = FrmInput.Init_Printer(myPort, myRate, True)
         Return RetVal
     End Function
     Private Sub imgBtnCashPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgBtnCashPrint.Click
         Dim RecPrint As Integer = 0
+        If PrintPreviewUse_Opt = "True" Then
+            Call Talbevan_Preview()
+            Exit Sub
+        End If
         ' CInt throws if the stored option is not a number. Values other than 0, 1 or 2 print
         ' nothing.
         RecPrint = CInt(GetOptionValue("Printer", "0"))

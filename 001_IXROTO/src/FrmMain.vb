@@ -26,6 +26,11 @@ Partial Public Class FrmMain
     Friend WithEvents txtAccnum As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
 
+    Private m_iPricenm As Integer       '단가 구분 (0 매입, 1 매출)
+    Private m_sTranBuySale As Integer   '거래처 구분 (2 매입처, 3 매출처)
+    Private m_sTblnm As String          '저장 테이블 (order_m, buy, sale)
+    Private m_RowCount As Integer       '거래처의 거래내역 줄 수
+
 #Region "중계등록"
     Private Sub Load_Storage()
         Dim cn As SqlCeConnection = Nothing
@@ -148,6 +153,7 @@ Partial Public Class FrmMain
             Case Else
                 ' The price list is rebuilt from scratch so prices from the previous product do
                 ' not remain.
+                DdPrice.SelectedIndex = -1 ' Mono keeps the old selection through Items.Clear
                 DdPrice.Items.Clear()
                 DdPrice.Text = ""
                 If DGProduct.Item(0, 0).ToString = "" Then
@@ -164,6 +170,7 @@ Partial Public Class FrmMain
                 DdPrice.SelectedIndex = 0
                 Call Load_MultiPrice()
                 txtQty.Focus()
+                Call QtyNumView()
         End Select
     End Sub
 
@@ -285,6 +292,7 @@ Partial Public Class FrmMain
         txtPName.Text = ""
         txtPNorm.Text = ""
         txtQty.Text = "1"
+        DdPrice.SelectedIndex = -1 ' Mono keeps the old selection through Items.Clear
         DdPrice.Items.Clear()
         DdPrice.Text = ""
     End Sub
@@ -326,6 +334,256 @@ Partial Public Class FrmMain
         DdPrice.Items.Add(DGProduct.Item(selRow, 3).ToString)
         Call Load_MultiPrice()
         txtQty.Focus()
+        Call QtyNumView()
+    End Sub
+#End Region
+
+#Region "입금, 프린터 옵션, 전송"
+    Private Sub TabPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage1.Click, TabPage2.Click, TabPage3.Click, pnlReceive.Click
+        ' 화면을 누르면 키보드를 내린다.
+        InputPanel1.Enabled = False
+    End Sub
+
+    Private Sub txtPName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPName.KeyDown
+        If e.KeyCode = Keys.Enter Then imgBtnPSearch_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' With the 숫자판 option (KeyNumView) the quantity is taken on the number pad.
+    ''' </summary>
+    Private Sub QtyNumView()
+        If KeyNumView_Opt <> "True" Then Exit Sub
+        g_sNum = txtQty.Text
+        g_bNumView = True
+        Dim frm As New FrmNum
+        frm.ShowDialog()
+        txtQty.Text = g_sNum
+    End Sub
+
+    Private Sub btnPritenOpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPritenOpt.Click
+        Dim i As Integer
+        m_cboCtrlSetPort.Items.Clear()
+        m_cboCtrlBaud.Items.Clear()
+        m_cboCtrlProtocol.Items.Clear()
+        m_cboCtrlSetPrinter.Items.Clear()
+        For i = 1 To 10
+            m_cboCtrlSetPort.Items.Add("COM" & i)
+        Next
+        m_cboCtrlBaud.Items.AddRange(New Object() {"9600 BPS", "19200 BPS", "38400 BPS", "57600 BPS", "115200 BPS"})
+        m_cboCtrlProtocol.Items.AddRange(New Object() {"USE", "NOT USE"})
+        m_cboCtrlSetPrinter.Items.AddRange(New Object() {"Bluebird 1250", "Bluebird 1300", "Woosim"})
+        m_cboCtrlSetPort.SelectedIndex = Val(GetOptionValue("SetPort", "1"))
+        m_cboCtrlBaud.SelectedIndex = Val(GetOptionValue("BaudRate", "0"))
+        m_cboCtrlProtocol.SelectedIndex = Val(GetOptionValue("SetProtcol", "0"))
+        m_cboCtrlSetPrinter.SelectedIndex = Val(GetOptionValue("Printer", "0"))
+        txtAccnum.Text = GetOptionValue("AccountNum", "")
+        pnlPrint.Location = New Point(0, 0)
+        pnlPrint.Visible = True
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        SetOptionValue("SetPort", m_cboCtrlSetPort.SelectedIndex.ToString)
+        SetOptionValue("BaudRate", m_cboCtrlBaud.SelectedIndex.ToString)
+        SetOptionValue("SetProtcol", m_cboCtrlProtocol.SelectedIndex.ToString)
+        SetOptionValue("Printer", m_cboCtrlSetPrinter.SelectedIndex.ToString)
+        SetOptionValue("AccountNum", txtAccnum.Text)
+        pnlPrint.Visible = False
+    End Sub
+
+    Private Sub Load_Receive()
+        LoadGrid(DGReceive, "receive", New String() {"코드", "일자", "입금액"}, _
+                 "SELECT code, dealdate, price FROM receive WHERE ccode = @p0 ORDER BY code", txtCcode.Text)
+    End Sub
+
+    Private Sub btnPrice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrice.Click
+        If txtCcode.Text = "" Then
+            MessageBox.Show("거래처를 먼저 선택해 주세요")
+            Exit Sub
+        End If
+        Call Load_Receive()
+        txtInprice.Text = ""
+        pnlReceive.Location = New Point(0, 0)
+        pnlReceive.Visible = True
+        txtInprice.Focus()
+    End Sub
+
+    Private Sub btnIsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIsave.Click
+        If Val(txtInprice.Text) = 0 Then
+            MessageBox.Show("입금액을 입력하세요.")
+            Exit Sub
+        End If
+        ' 현금(type 1) 입금, 오늘 날짜
+        If Not SQLEXECUTE("INSERT INTO receive (ccode, cname, price, type, dealdate, dealtime) VALUES (@p0, @p1, @p2, 1, @p3, @p4)", _
+                          txtCcode.Text, txtCName.Text, Val(txtInprice.Text), Format(Now, "yyyy-MM-dd"), Format(Now, "hhmm")) Then
+            MessageBox.Show("저장에 실패했습니다")
+            Exit Sub
+        End If
+        txtInprice.Text = ""
+        Call Load_Receive()
+    End Sub
+
+    Private Sub btnIdel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIdel.Click
+        If DGReceive.VisibleRowCount > 0 Then
+            If SQLEXECUTE("DELETE FROM receive WHERE code = @p0", DGReceive.Item(DGReceive.CurrentRowIndex, 0).ToString) Then Call Load_Receive()
+        Else
+            MessageBox.Show("삭제할 내용이 없습니다.")
+        End If
+    End Sub
+
+    Private Sub btnIclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIclose.Click
+        pnlReceive.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Sends the local orders (004), purchases (003, 1) and sales (003, 2) to the PC, one request
+    ''' per partner and table, each line as the nine fields of the live entry screen. The local
+    ''' rows stay for the reports.
+    ''' </summary>
+    Private Sub btnTTrans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTTrans.Click
+        Dim cn As SqlCeConnection = Nothing
+        Dim dr As SqlCeDataReader = Nothing
+        Dim nSent As Integer = 0
+        Dim nFailed As Integer = 0
+
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            For Each sJob As String() In New String()() { _
+                    New String() {"order_m", "004", "0", "odate", "pdate"}, _
+                    New String() {"buy", "003", "1", "scode", "''"}, _
+                    New String() {"sale", "003", "2", "scode", "''"}}
+                Dim lines As New Dictionary(Of String, String)
+                GetSQLResult(cn, "SELECT ccode, cname, pname, pnorm, qnt, price, " & sJob(3) & ", " & sJob(4) & ", ccode, pcode FROM " & sJob(0) & " ORDER BY ccode, code", dr)
+                If dr Is Nothing Then Throw New Exception(sJob(0) & " 자료를 읽지 못했습니다.")
+                Do While dr.Read
+                    Dim sLine As String = ""
+                    For k As Integer = 1 To 9
+                        sLine = sLine & dr.Item(k).ToString & IIf(k < 9, vbTab, "")
+                    Next
+                    Dim sCcode As String = dr.Item(0).ToString
+                    lines(sCcode) = If(lines.ContainsKey(sCcode), lines(sCcode) & vbCr, "") & sLine
+                Loop
+                dr.Close()
+                cn.Close()
+                For Each sLines As String In lines.Values
+                    If GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & sJob(1) & vbTab & sJob(2) & vbCr & sLines).Substring(0, 1) <> "e" Then
+                        nSent = nSent + 1
+                    Else
+                        nFailed = nFailed + 1
+                    End If
+                Next
+            Next
+            Cursor.Current = Cursors.Default
+            If nSent + nFailed = 0 Then
+                MessageBox.Show("전송할 자료가 없습니다.")
+            ElseIf nFailed = 0 Then
+                MessageBox.Show("전송되었습니다 (" & nSent & "건)")
+            Else
+                MessageBox.Show("전송에 실패하였습니다. (" & nFailed & "건)")
+            End If
+        Catch ex As Exception
+            Cursor.Current = Cursors.Default
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+#End Region
+
+#Region "영수증"
+    ''' <summary>
+    ''' 영수증 미리보기 (PrintPreviewUse): the partner's sale lines in the preview's twelve columns.
+    ''' </summary>
+    Private Sub Talbevan_Preview()
+        Dim frm As New FrmTalbevan_Print
+        LoadGrid(frm.DGTrade, "sale", New String() {"상품명", "규격", "박스", "낱개", "총수량", "단가", "할인액", "합계", "창고", "일자", "상품코드", "거래코드"}, _
+                 "SELECT pname, pnorm, boxqnt, piceqnt, qnt, price, dc, total, scode, dealdate, pcode, code FROM sale WHERE ccode = @p0 ORDER BY code", txtCcode.Text)
+        frm.g_Ccode = txtCcode.Text
+        frm.Show()
+        frm.Talbevan_Print_Prevew()
+    End Sub
+
+    ''' <summary>The partner's lines in DGTrade as receipt lines of 32 columns.</summary>
+    Private Function Receipt_Lines(ByRef dTotal As Double) As List(Of String)
+        Dim lines As New List(Of String)
+        dTotal = 0
+        lines.Add("      " & PrintTitle_Opt)
+        lines.Add("--------------------------------")
+        lines.Add("거래처: " & txtCName.Text)
+        lines.Add("일  시: " & Format(Now, "yyyy-MM-dd HH:mm"))
+        lines.Add("--------------------------------")
+        lines.Add(" 상품명             수량     금액")
+        For i As Integer = 0 To m_RowCount - 1
+            Dim dAmt As Double = Val(DGTrade.Item(i, 6).ToString)
+            dTotal = dTotal + dAmt
+            lines.Add(HLeft(DGTrade.Item(i, 0).ToString & "/" & DGTrade.Item(i, 1).ToString, 19, False) & _
+                      Format(Val(DGTrade.Item(i, 2).ToString), "#,##0").PadLeft(4) & Format(dAmt, "#,##0").PadLeft(9))
+        Next
+        lines.Add("--------------------------------")
+        lines.Add("합  계:" & Format(dTotal, "#,##0").PadLeft(25))
+        If GetOptionValue("AccountNum", "") <> "" Then lines.Add("계  좌: " & GetOptionValue("AccountNum", ""))
+        lines.Add("담  당: " & g_sUsernm)
+        Return lines
+    End Function
+
+    Private Sub Blue_Print(ByVal iFontType As Integer)
+        Dim Prt As New Bluebird.BIP.Printer.Printer
+        Dim dTotal As Double
+
+        If m_RowCount = 0 Then
+            MessageBox.Show("출력할 데이터가 없습니다.")
+            Exit Sub
+        End If
+        Try
+            If Not Prt.Open(0) Then '프린터 열기 실패
+                MessageBox.Show("Open Error")
+                Exit Sub
+            End If
+            Prt.SetDensity(4)
+            Prt.SetLineSpacing(24)
+            Prt.RegisterFontType(iFontType)
+            For Each sLine As String In Receipt_Lines(dTotal)
+                Prt.PrintText(sLine & vbCrLf, 0)
+            Next
+            For iLineFeed As Integer = 0 To Val(OPT_PrtBlank)
+                Prt.PrintText("" & vbCrLf, 0)
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            Prt.WaitUntilPrintEnd()
+            Prt.Close()
+        End Try
+    End Sub
+
+    Private Sub Blue_Print1250()
+        Call Blue_Print(&H1)
+    End Sub
+
+    Private Sub Blue_Print1300()
+        Call Blue_Print(&H2)
+    End Sub
+
+    Private Sub Woosim_Print()
+        Dim nStatus As Integer = 0
+        Dim dTotal As Double
+
+        If m_RowCount = 0 Then
+            MessageBox.Show("출력할 데이터가 없습니다.")
+            Exit Sub
+        End If
+        ' 1 연결, -1 이미 연결됨
+        Dim RetVal As Integer = Connect_Printer()
+        If RetVal <> 1 And RetVal <> -1 Then
+            MessageBox.Show("프린터 연결에 실패했습니다.")
+            Exit Sub
+        End If
+        For Each sLine As String In Receipt_Lines(dTotal)
+            nStatus = FrmInput.Save_Spool(sLine & vbLf, 0, False)
+        Next
+        nStatus = FrmInput.Save_Spool(vbLf & vbLf, 0, False)
+        If FrmInput.Print_Spool(False) > 0 Then
+            MessageBox.Show("출력 데이타 전송" & nStatus.ToString & "Byte")
+        Else
+            MessageBox.Show("출력에 실패했습니다.")
+        End If
     End Sub
 #End Region
 

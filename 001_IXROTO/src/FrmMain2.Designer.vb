@@ -17,6 +17,7 @@ Partial Class FrmMain2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.LblTitle = New System.Windows.Forms.Label
+        Me.BtnEntry = New System.Windows.Forms.Button
         Me.BtnBcode = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
@@ -29,6 +30,15 @@ Partial Class FrmMain2
         Me.LblTitle.Size = New System.Drawing.Size(224, 26)
         Me.LblTitle.Text = "메인 메뉴"
         Me.LblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'BtnEntry
+        '
+        Me.BtnEntry.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnEntry.Location = New System.Drawing.Point(124, 56)
+        Me.BtnEntry.Name = "BtnEntry"
+        Me.BtnEntry.Size = New System.Drawing.Size(108, 40)
+        Me.BtnEntry.TabIndex = 1
+        Me.BtnEntry.Text = "등록관리"
         '
         'BtnBcode
         '
@@ -53,6 +63,7 @@ Partial Class FrmMain2
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(240, 296)
         Me.Controls.Add(Me.LblTitle)
+        Me.Controls.Add(Me.BtnEntry)
         Me.Controls.Add(Me.BtnBcode)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
@@ -62,6 +73,7 @@ Partial Class FrmMain2
 
     End Sub
     Friend WithEvents LblTitle As System.Windows.Forms.Label
+    Friend WithEvents BtnEntry As System.Windows.Forms.Button
     Friend WithEvents BtnBcode As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

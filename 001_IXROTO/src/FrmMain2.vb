@@ -18,6 +18,9 @@ Public Class FrmMain2
             Exit Sub
         End If
         LblTitle.Text = g_sUsernm
+        g_Info = New FrmInfo
+        g_Input = New FrmInput
+        g_Tradeinfo = New FrmTradeInfo
     End Sub
 
     ''' <summary>
@@ -37,6 +40,12 @@ Public Class FrmMain2
                 SQLEXECUTE(sSQL)
             End If
         Next
+    End Sub
+
+    Private Sub BtnEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEntry.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmMain
+        frm.Show()
     End Sub
 
     Private Sub BtnBcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBcode.Click

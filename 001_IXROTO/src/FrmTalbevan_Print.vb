@@ -181,12 +181,11 @@ Public Class FrmTalbevan_Print
             sPrtDangaYN = PrintDangaNot_Opt
             sPrtQutyYN = PrintQutNot_Opt
 
-            m_RowCount = DGTrade.VisibleRowCount
+            ' Every line of the hidden grid's table is read (VisibleRowCount counts only the rows
+            ' the grid has room to show, none while it is hidden).
+            m_RowCount = CType(DGTrade.DataSource, DataTable).Rows.Count
 
-            ' Rows 0 through VisibleRowCount − 2 are read, so the last visible row is never
-            ' printed. With fewer than two visible rows, no items are listed and all totals stay
-            ' 0.
-            For i = 0 To m_RowCount - 2
+            For i = 0 To m_RowCount - 1
 
                 ' A total quantity of exactly "0" is priced as one unit. For example, quantity 0,
                 ' unit price 1,000 and discount 0 give an amount of 1,000, not 0.
@@ -423,13 +422,13 @@ Public Class FrmTalbevan_Print
             sPrtDangaYN = PrintDangaNot_Opt
             sPrtQutyYN = PrintQutNot_Opt
 
-            m_RowCount = DGTrade.VisibleRowCount
+            m_RowCount = CType(DGTrade.DataSource, DataTable).Rows.Count
 
             ' The item rules here repeat those in Print_Pre_wTalbevan. A change to quantity,
             ' amount or total rules has to be made in both places.
-            For i = 0 To m_RowCount - 2
-                ' The barcode comes from the value in column COL_창고.
-                sBcode = RPadi(PcodeToBcode(DGTrade.Item(i, COL_창고).ToString), 14)
+            For i = 0 To m_RowCount - 1
+                ' The barcode is looked up by the product code in column COL_상품코드.
+                sBcode = RPadi(PcodeToBcode(DGTrade.Item(i, COL_상품코드).ToString), 14)
 
                 iLsQty = IIf(Trim(DGTrade.Item(i, COL_총수량).ToString) = "0", "1", DGTrade.Item(i, COL_총수량).ToString)
 

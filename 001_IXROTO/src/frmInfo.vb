@@ -102,7 +102,7 @@ Public Class FrmInfo
         Dim strSQL As String = ""
         ' The header is tab-separated and ends with a carriage return before the SQL text. Its
         ' last field, 11, equals the number of columns selected below.
-        strSQL = strSQL & modTransServer.g_sLogginID & Chr(9) & modTransServer.g_sUsercode & Chr(9) & "002" & Chr(9) & "11" & Chr(13)
+        strSQL = strSQL & modMain.g_sLogginID & Chr(9) & modMain.g_sUsercode & Chr(9) & "002" & Chr(9) & "11" & Chr(13)
         strSQL = strSQL & "SELECT compname, ceoname, telno1, fax, compsn, curn_baln_sale, sale_dc, limitbaln, zipcode, "
         ' Doubling single quotes keeps a code that contains ' inside the string literal.
         strSQL = strSQL & " addr1, addr2  FROM customer Where code ='" & Replace(ccode, "'", "''") & "'"
@@ -135,7 +135,7 @@ Public Class FrmInfo
         Dim array(7) As String
         Dim resultStr As String
         Dim strSQL As String = ""
-        strSQL = strSQL & modTransServer.g_sLogginID & Chr(9) & modTransServer.g_sUsercode & Chr(9) & "002" & Chr(9) & "7" & Chr(13)
+        strSQL = strSQL & modMain.g_sLogginID & Chr(9) & modMain.g_sUsercode & Chr(9) & "002" & Chr(9) & "7" & Chr(13)
         strSQL = strSQL & "SELECT M.code, M.name, M.norm, D.buyprice, D.saleprice, C.compname, M.packqnt "
         ' The LEFT JOINs still return a product that has no detail row or no supplier.
         strSQL = strSQL & " FROM (product_m AS M LEFT JOIN product_d AS D ON M.code = D.pcode) LEFT JOIN customer AS C ON M.ccode = C.code "

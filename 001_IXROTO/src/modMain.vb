@@ -46,7 +46,7 @@ Module modMain
     Public g_bPriceChang As Boolean = True
     Public g_iOSX As Integer = 0
     Public g_iOSY As Integer = 0
-    Public g_dMulty As Double = 0.0
+    Public g_dMulty As Double = 1.0
     Public g_bNumView As Boolean = True
 
     'AT970 사용시 옵션
@@ -173,6 +173,11 @@ Module modMain
 
 
     Public print As New PrinterDLL_Net.Printer
+
+    ' 실시간 화면 (기초정보, 실시간 입력, 처리내역) : 시작할 때 만들고 서로 Visible 로 오간다.
+    Public g_Info As FrmInfo
+    Public g_Input As FrmInput
+    Public g_Tradeinfo As FrmTradeInfo
 
     '///////////////////////////////////////////////////////////////////////////////////////////////////
     Public Sub FormInit(ByVal frm As System.Windows.Forms.Form)

@@ -27,6 +27,14 @@ Module modTransServer
         End Try
     End Function
 
+    ''' <summary>
+    ''' A "002" query on the PC: the SQL with ? for each value, the values one a line after it.
+    ''' </summary>
+    Public Function GetPCResult(ByVal sql As String, ByVal nCols As Integer, ByVal ParamArray values() As String) As String
+        GetPCResult = GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & "002" & vbTab & nCols & vbCr & sql & _
+                                   String.Concat(Array.ConvertAll(values, Function(v) vbCr & v)))
+    End Function
+
     Public Function GetTransDate(ByVal sCode As String) As String
         GetTransDate = GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & sCode & vbTab & "0" & vbCr)
     End Function
@@ -80,6 +88,18 @@ Module modTransServer
             End Using
         Catch ex As Exception
             GetSQLCount = 0
+        End Try
+    End Function
+
+    ''' <summary>The first value of sExpr over the rows of sTable that match sWhere; "" for NULL or no row.</summary>
+    Public Function GetRecord(ByVal sTable As String, ByVal sExpr As String, ByVal sWhere As String) As String
+        Try
+            Using cn As New SqlCeConnection(DBConnectString())
+                cn.Open()
+                GetRecord = Convert.ToString(NewCommand(cn, "SELECT " & sExpr & " FROM " & sTable & " WHERE " & sWhere, New Object() {}).ExecuteScalar())
+            End Using
+        Catch ex As Exception
+            GetRecord = ""
         End Try
     End Function
 

@@ -69,6 +69,11 @@ Public Class StartTests
             Assert.True(menu.Visible)
             Assert.Equal("김영업", menu.LblTitle.Text)
             Assert.Empty(catcher.Messages)
+            Click(menu.BtnEntry)
+            Dim entry As FrmMain = Application.OpenForms.OfType(Of FrmMain)().Single()
+            Assert.Equal(1, entry.TabSelect.SelectedIndex)
+            Assert.Equal("매출등록", entry.Text)
+            entry.Close()
         End Using
     End Sub
 
