@@ -19,6 +19,7 @@ Partial Class FrmMain2
         Me.LblTitle = New System.Windows.Forms.Label
         Me.BtnEntry = New System.Windows.Forms.Button
         Me.BtnBcode = New System.Windows.Forms.Button
+        Me.BtnTrade = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -49,6 +50,15 @@ Partial Class FrmMain2
         Me.BtnBcode.TabIndex = 7
         Me.BtnBcode.Text = "스캐너"
         '
+        'BtnTrade
+        '
+        Me.BtnTrade.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnTrade.Location = New System.Drawing.Point(8, 100)
+        Me.BtnTrade.Name = "BtnTrade"
+        Me.BtnTrade.Size = New System.Drawing.Size(108, 40)
+        Me.BtnTrade.TabIndex = 2
+        Me.BtnTrade.Text = "처리내역"
+        '
         'BtnExit
         '
         Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
@@ -65,6 +75,7 @@ Partial Class FrmMain2
         Me.Controls.Add(Me.LblTitle)
         Me.Controls.Add(Me.BtnEntry)
         Me.Controls.Add(Me.BtnBcode)
+        Me.Controls.Add(Me.BtnTrade)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
         Me.Name = "FrmMain2"
@@ -75,5 +86,6 @@ Partial Class FrmMain2
     Friend WithEvents LblTitle As System.Windows.Forms.Label
     Friend WithEvents BtnEntry As System.Windows.Forms.Button
     Friend WithEvents BtnBcode As System.Windows.Forms.Button
+    Friend WithEvents BtnTrade As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

@@ -54,6 +54,12 @@ Public Class FrmMain2
         frm.Show()
     End Sub
 
+    Private Sub BtnTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTrade.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmTradeInfo
+        frm.Show()
+    End Sub
+
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Me.Close()
     End Sub

@@ -129,7 +129,7 @@ Public Class FrmTradeInfo
         SendStr = SendStr & m_tTbl & " AS s "
         SendStr = SendStr & " LEFT JOIN storehouse AS h ON s.scode = h.code) LEFT JOIN customer AS c ON s.ccode = c.code Where s.code ='" & ccode.Replace("'", "''") & "'"
         Dim strbuffer As String = GetSQLResult(SendStr)
-        result = strbuffer.Split(New Char() {vbTab})
+        result = strbuffer.Substring(1).Split(New Char() {vbTab})
 
         Try
             pnlTrade.Visible = True
@@ -160,7 +160,7 @@ Public Class FrmTradeInfo
         SendStr = SendStr & " LEFT JOIN customer AS c ON o.ccode = c.code Where o.ordno ='" & ocode.Replace("'", "''") & "'"
 
         Dim strbuffer As String = GetSQLResult(SendStr)
-        result = strbuffer.Split(New Char() {vbTab})
+        result = strbuffer.Substring(1).Split(New Char() {vbTab})
         Try
             pnlOrder.Visible = True
             txtOcode.Text = result(0)

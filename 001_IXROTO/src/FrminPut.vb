@@ -203,8 +203,9 @@ Public Class FrmInput
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        ' The row is chosen by the grid's current row number and marked as deleted.
-        If DGTrade.VisibleRowCount > 0 Then tradeDataSet.Tables("Trader").Rows(DGTrade.CurrentCell.RowNumber).Delete()
+        ' The row is chosen by the grid's current row number and removed, so 전송 and the receipt,
+        ' which count Traderdt.Rows, no longer see it.
+        If DGTrade.VisibleRowCount > 0 Then tradeDataSet.Tables("Trader").Rows.RemoveAt(DGTrade.CurrentCell.RowNumber)
     End Sub
 
     Private Sub DGTrade_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGTrade.GotFocus

@@ -107,7 +107,7 @@ Public Class FrmInfo
         ' Doubling single quotes keeps a code that contains ' inside the string literal.
         strSQL = strSQL & " addr1, addr2  FROM customer Where code ='" & Replace(ccode, "'", "''") & "'"
         resultStr = modTransServer.GetSQLResult(strSQL)
-        array = resultStr.Split(Chr(9))
+        array = resultStr.Substring(1).Split(Chr(9))
         ' Any missing field makes the indexing below throw, which is shown as a message.
         Try
             Call AllClose()
@@ -141,7 +141,7 @@ Public Class FrmInfo
         strSQL = strSQL & " FROM (product_m AS M LEFT JOIN product_d AS D ON M.code = D.pcode) LEFT JOIN customer AS C ON M.ccode = C.code "
         strSQL = strSQL & " WHERE M.code ='" & Replace(pcode, "'", "''") & "'"
         resultStr = modTransServer.GetSQLResult(strSQL)
-        array = resultStr.Split(Chr(9))
+        array = resultStr.Substring(1).Split(Chr(9))
         Try
             Call AllClose()
 

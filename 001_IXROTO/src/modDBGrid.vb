@@ -169,6 +169,8 @@ Module modDBGrid
 
     ''' <summary>Deletes the rows of a PC table that match sWhere; True when the PC did it.</summary>
     Public Function Data_Del(ByVal sTable As String, ByVal sWhere As String) As Boolean
+        ' 로컬의 주문 테이블 (order_m) 은 PC 에서 ordbook_m 이다.
+        If sTable = "order_m" Then sTable = "ordbook_m"
         Data_Del = GetPCResult("DELETE FROM " & sTable & " WHERE " & sWhere, 0).Substring(0, 1) = "s"
     End Function
 
