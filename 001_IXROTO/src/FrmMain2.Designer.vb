@@ -20,6 +20,8 @@ Partial Class FrmMain2
         Me.BtnEntry = New System.Windows.Forms.Button
         Me.BtnBcode = New System.Windows.Forms.Button
         Me.BtnTrade = New System.Windows.Forms.Button
+        Me.BtnSilsa = New System.Windows.Forms.Button
+        Me.BtnMove = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -59,6 +61,24 @@ Partial Class FrmMain2
         Me.BtnTrade.TabIndex = 2
         Me.BtnTrade.Text = "처리내역"
         '
+        'BtnSilsa
+        '
+        Me.BtnSilsa.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnSilsa.Location = New System.Drawing.Point(124, 100)
+        Me.BtnSilsa.Name = "BtnSilsa"
+        Me.BtnSilsa.Size = New System.Drawing.Size(108, 40)
+        Me.BtnSilsa.TabIndex = 3
+        Me.BtnSilsa.Text = "재고실사"
+        '
+        'BtnMove
+        '
+        Me.BtnMove.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnMove.Location = New System.Drawing.Point(8, 144)
+        Me.BtnMove.Name = "BtnMove"
+        Me.BtnMove.Size = New System.Drawing.Size(108, 40)
+        Me.BtnMove.TabIndex = 4
+        Me.BtnMove.Text = "창고이동"
+        '
         'BtnExit
         '
         Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
@@ -76,6 +96,8 @@ Partial Class FrmMain2
         Me.Controls.Add(Me.BtnEntry)
         Me.Controls.Add(Me.BtnBcode)
         Me.Controls.Add(Me.BtnTrade)
+        Me.Controls.Add(Me.BtnSilsa)
+        Me.Controls.Add(Me.BtnMove)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
         Me.Name = "FrmMain2"
@@ -87,5 +109,7 @@ Partial Class FrmMain2
     Friend WithEvents BtnEntry As System.Windows.Forms.Button
     Friend WithEvents BtnBcode As System.Windows.Forms.Button
     Friend WithEvents BtnTrade As System.Windows.Forms.Button
+    Friend WithEvents BtnSilsa As System.Windows.Forms.Button
+    Friend WithEvents BtnMove As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

@@ -60,6 +60,18 @@ Public Class FrmMain2
         frm.Show()
     End Sub
 
+    Private Sub BtnSilsa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSilsa.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmSilsa
+        frm.Show()
+    End Sub
+
+    Private Sub BtnMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMove.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmMove
+        frm.Show()
+    End Sub
+
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Me.Close()
     End Sub

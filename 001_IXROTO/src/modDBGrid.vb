@@ -80,6 +80,24 @@ Module modDBGrid
         Load_StorageQty = LoadGrid(DG, "invn_real", New String() {"창고", "재고"}, sql, pcode)
     End Function
 
+    ''' <summary>The storehouses into cbo as "code name", the first one chosen; their codes in order.</summary>
+    Public Function Load_StorageList(ByVal cbo As ComboBox) As List(Of Integer)
+        Dim cn As SqlCeConnection = Nothing
+        Dim dr As SqlCeDataReader = Nothing
+        Load_StorageList = New List(Of Integer)
+        cbo.Items.Clear()
+        GetSQLResult(cn, "SELECT code, name FROM storehouse ORDER BY code", dr)
+        If dr IsNot Nothing Then
+            Do While dr.Read
+                Load_StorageList.Add(CInt(dr.Item(0)))
+                cbo.Items.Add(dr.Item(0).ToString & " " & dr.Item(1).ToString)
+            Loop
+            dr.Close()
+        End If
+        If cn IsNot Nothing Then cn.Close()
+        If cbo.Items.Count > 0 Then cbo.SelectedIndex = 0
+    End Function
+
     ''' <summary>
     ''' The partner's rows of order_m, buy or sale. Columns: 0 product, 1 spec, 2 quantity, 3 price,
     ''' 4 amount, 5 tax, 6 total, 7 code (the delete key).
