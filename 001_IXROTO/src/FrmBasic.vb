@@ -644,7 +644,7 @@ Public Class FrmBasic
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim frm As New FrmEntry
+        Dim frm As New FrmMain
 
         frm.Show()
     End Sub
@@ -654,7 +654,7 @@ Public Class FrmBasic
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim frm As New FrmDetail
+        Dim frm As New FrmTradeInfo
 
         frm.Show()
     End Sub
@@ -691,7 +691,7 @@ Public Class FrmBasic
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim frm As New FrmComp
+        Dim frm As New FrmInfo
 
         frm.Show()
     End Sub
@@ -700,9 +700,10 @@ Public Class FrmBasic
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
 
-        Dim frm As New FrmProduct
+        Dim frm As New FrmInfo
 
         frm.Show()
+        frm.cboGu.SelectedIndex = 1
     End Sub
 
     Private Sub DGBCustomer_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DGBCustomer.CurrentCellChanged

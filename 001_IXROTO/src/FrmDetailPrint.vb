@@ -579,14 +579,14 @@ Public Class FrmDetailPrint
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
-        Dim frmB As FrmEntry = New FrmEntry
+        Dim frmB As FrmMain = New FrmMain
         frmB.Show()
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
-        Dim frmB As FrmDetail = New FrmDetail
+        Dim frmB As FrmTradeInfo = New FrmTradeInfo
         frmB.Show()
     End Sub
 
@@ -629,14 +629,15 @@ Public Class FrmDetailPrint
     Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
-        Dim frmB As FrmComp = New FrmComp
+        Dim frmB As FrmInfo = New FrmInfo
         frmB.Show()
     End Sub
 
     Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
         Me.Close()
         Cursor.Current = Cursors.WaitCursor
-        Dim frmB As FrmProduct = New FrmProduct
+        Dim frmB As FrmInfo = New FrmInfo
         frmB.Show()
+        frmB.cboGu.SelectedIndex = 1
     End Sub
 End Class

@@ -22,6 +22,9 @@ Partial Class FrmMain2
         Me.BtnTrade = New System.Windows.Forms.Button
         Me.BtnSilsa = New System.Windows.Forms.Button
         Me.BtnMove = New System.Windows.Forms.Button
+        Me.BtnBasic = New System.Windows.Forms.Button
+        Me.BtnDetailPrint = New System.Windows.Forms.Button
+        Me.BtnMisu = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -79,6 +82,33 @@ Partial Class FrmMain2
         Me.BtnMove.TabIndex = 4
         Me.BtnMove.Text = "창고이동"
         '
+        'BtnBasic
+        '
+        Me.BtnBasic.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnBasic.Location = New System.Drawing.Point(8, 56)
+        Me.BtnBasic.Name = "BtnBasic"
+        Me.BtnBasic.Size = New System.Drawing.Size(108, 40)
+        Me.BtnBasic.TabIndex = 0
+        Me.BtnBasic.Text = "기초관리"
+        '
+        'BtnDetailPrint
+        '
+        Me.BtnDetailPrint.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnDetailPrint.Location = New System.Drawing.Point(124, 144)
+        Me.BtnDetailPrint.Name = "BtnDetailPrint"
+        Me.BtnDetailPrint.Size = New System.Drawing.Size(108, 40)
+        Me.BtnDetailPrint.TabIndex = 5
+        Me.BtnDetailPrint.Text = "현황출력"
+        '
+        'BtnMisu
+        '
+        Me.BtnMisu.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnMisu.Location = New System.Drawing.Point(8, 188)
+        Me.BtnMisu.Name = "BtnMisu"
+        Me.BtnMisu.Size = New System.Drawing.Size(108, 40)
+        Me.BtnMisu.TabIndex = 6
+        Me.BtnMisu.Text = "미수현황"
+        '
         'BtnExit
         '
         Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
@@ -98,6 +128,9 @@ Partial Class FrmMain2
         Me.Controls.Add(Me.BtnTrade)
         Me.Controls.Add(Me.BtnSilsa)
         Me.Controls.Add(Me.BtnMove)
+        Me.Controls.Add(Me.BtnBasic)
+        Me.Controls.Add(Me.BtnDetailPrint)
+        Me.Controls.Add(Me.BtnMisu)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
         Me.Name = "FrmMain2"
@@ -111,5 +144,8 @@ Partial Class FrmMain2
     Friend WithEvents BtnTrade As System.Windows.Forms.Button
     Friend WithEvents BtnSilsa As System.Windows.Forms.Button
     Friend WithEvents BtnMove As System.Windows.Forms.Button
+    Friend WithEvents BtnBasic As System.Windows.Forms.Button
+    Friend WithEvents BtnDetailPrint As System.Windows.Forms.Button
+    Friend WithEvents BtnMisu As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

@@ -8,6 +8,8 @@ Public Class FrmMain2
             If Not System.IO.File.Exists(APP_Path & "\DBS\dbMain.sdf") Then
                 Call CreateDataBase()
             End If
+            ' 현황출력이 HTML 파일을 쓰는 폴더
+            System.IO.Directory.CreateDirectory(APP_Path & "\Detail")
         Catch ex As Exception
             MessageBox.Show(ex.Message, g_sProjectName)
         End Try
@@ -69,6 +71,24 @@ Public Class FrmMain2
     Private Sub BtnMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMove.Click
         Cursor.Current = Cursors.WaitCursor
         Dim frm As New FrmMove
+        frm.Show()
+    End Sub
+
+    Private Sub BtnBasic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBasic.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmBasic
+        frm.Show()
+    End Sub
+
+    Private Sub BtnDetailPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDetailPrint.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmDetailPrint
+        frm.Show()
+    End Sub
+
+    Private Sub BtnMisu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMisu.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmMisu
         frm.Show()
     End Sub
 

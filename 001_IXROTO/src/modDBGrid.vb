@@ -192,6 +192,17 @@ Module modDBGrid
         Data_Del = GetPCResult("DELETE FROM " & sTable & " WHERE " & sWhere, 0).Substring(0, 1) = "s"
     End Function
 
+    ''' <summary>The grids' common look.</summary>
+    Public Sub DG_Degign(ByVal DG As DataGrid)
+        DG.BackgroundColor = Color.White
+        DG.HeaderBackColor = Color.LightSteelBlue
+        DG.HeaderForeColor = Color.Black
+        DG.GridLineColor = Color.Silver
+        DG.SelectionBackColor = Color.SteelBlue
+        DG.SelectionForeColor = Color.White
+        DG.RowHeadersVisible = False
+    End Sub
+
     ''' <summary>
     ''' sText cut or padded with spaces to iWidth columns, a Hangul character taking two
     ''' (Encoding.Default bytes, as LPad). bRight puts the spaces before the text.
