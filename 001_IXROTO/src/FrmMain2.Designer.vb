@@ -25,6 +25,7 @@ Partial Class FrmMain2
         Me.BtnBasic = New System.Windows.Forms.Button
         Me.BtnDetailPrint = New System.Windows.Forms.Button
         Me.BtnMisu = New System.Windows.Forms.Button
+        Me.BtnOptions = New System.Windows.Forms.Button
         Me.BtnExit = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
@@ -109,6 +110,15 @@ Partial Class FrmMain2
         Me.BtnMisu.TabIndex = 6
         Me.BtnMisu.Text = "미수현황"
         '
+        'BtnOptions
+        '
+        Me.BtnOptions.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.BtnOptions.Location = New System.Drawing.Point(8, 232)
+        Me.BtnOptions.Name = "BtnOptions"
+        Me.BtnOptions.Size = New System.Drawing.Size(108, 40)
+        Me.BtnOptions.TabIndex = 8
+        Me.BtnOptions.Text = "환경설정"
+        '
         'BtnExit
         '
         Me.BtnExit.BackColor = System.Drawing.Color.LightSteelBlue
@@ -131,6 +141,7 @@ Partial Class FrmMain2
         Me.Controls.Add(Me.BtnBasic)
         Me.Controls.Add(Me.BtnDetailPrint)
         Me.Controls.Add(Me.BtnMisu)
+        Me.Controls.Add(Me.BtnOptions)
         Me.Controls.Add(Me.BtnExit)
         Me.MaximizeBox = False
         Me.Name = "FrmMain2"
@@ -147,5 +158,6 @@ Partial Class FrmMain2
     Friend WithEvents BtnBasic As System.Windows.Forms.Button
     Friend WithEvents BtnDetailPrint As System.Windows.Forms.Button
     Friend WithEvents BtnMisu As System.Windows.Forms.Button
+    Friend WithEvents BtnOptions As System.Windows.Forms.Button
     Friend WithEvents BtnExit As System.Windows.Forms.Button
 End Class

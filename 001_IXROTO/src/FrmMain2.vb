@@ -92,6 +92,12 @@ Public Class FrmMain2
         frm.Show()
     End Sub
 
+    Private Sub BtnOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOptions.Click
+        Cursor.Current = Cursors.WaitCursor
+        Dim frm As New FrmOptions
+        frm.Show()
+    End Sub
+
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExit.Click
         Me.Close()
     End Sub

@@ -31,9 +31,7 @@ Public Class ReportTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.GetType().Name <> "MessageBoxForm" Then f.Dispose()
-        Next
+        DisposeForms()
         catcher.Dispose()
         Environment.SetEnvironmentVariable("IXROTO_PRINTER_OUT", Nothing)
     End Sub

@@ -13,12 +13,21 @@ Friend Module TestHelpers
         Return path
     End Function
 
-    ''' <summary>A fresh program folder with the database the start creates.</summary>
+    ''' <summary>A fresh program folder with the database the start creates, default options.</summary>
     Public Sub NewDatabase()
         NewProgramFolder()
         Using f As New FrmMain2
             f.CreateDataBase()
         End Using
+        ' The options of an earlier test are module values: back to the defaults.
+        Option_Check()
+    End Sub
+
+    ''' <summary>Disposes the forms a test left open (message boxes aside).</summary>
+    Public Sub DisposeForms()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name <> "MessageBoxForm" Then f.Dispose()
+        Next
     End Sub
 
     Public Sub Click(ByVal c As Object)
@@ -49,7 +58,7 @@ Friend Class MessageCatcher
 
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
-    Private ReadOnly m_Actions As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly m_Actions As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Private WithEvents m_Timer As New Timer With {.Interval = 30}
 
     Public Sub New()
@@ -57,7 +66,11 @@ Friend Class MessageCatcher
     End Sub
 
     Public Sub WhenShown(Of T As Form)(ByVal action As Action(Of T))
-        m_Actions.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) action(CType(f, T))))
+        WhenShownNamed(GetType(T).Name, Sub(f) action(CType(f, T)))
+    End Sub
+
+    Public Sub WhenShownNamed(ByVal typeName As String, ByVal action As Action(Of Form))
+        m_Actions.Add(New KeyValuePair(Of String, Action(Of Form))(typeName, action))
     End Sub
 
     Private Sub m_Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Timer.Tick
@@ -68,7 +81,7 @@ Friend Class MessageCatcher
                 Exit Sub
             End If
             For Each a In m_Actions.ToList()
-                If a.Key Is f.GetType() AndAlso f.Visible Then
+                If a.Key = f.GetType().Name AndAlso f.Visible Then
                     m_Actions.Remove(a)
                     a.Value.Invoke(f)
                     Exit Sub
