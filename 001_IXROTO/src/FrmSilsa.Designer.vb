@@ -105,14 +105,14 @@ Partial Class FrmSilsa
         '
         Me.DGProduct.Location = New System.Drawing.Point(4, 50)
         Me.DGProduct.Name = "DGProduct"
-        Me.DGProduct.Size = New System.Drawing.Size(232, 216)
+        Me.DGProduct.Size = New System.Drawing.Size(232, 188)
         Me.DGProduct.ReadOnly = True
         '
         'BtnPclose
         '
-        Me.BtnPclose.Location = New System.Drawing.Point(181, 272)
+        Me.BtnPclose.Location = New System.Drawing.Point(176, 244)
         Me.BtnPclose.Name = "BtnPclose"
-        Me.BtnPclose.Size = New System.Drawing.Size(54, 21)
+        Me.BtnPclose.Size = New System.Drawing.Size(58, 25)
         Me.BtnPclose.Text = "닫기"
         Me.BtnPclose.BackColor = System.Drawing.Color.LightSteelBlue
         Me.BtnPclose.ForeColor = System.Drawing.Color.Black
@@ -146,9 +146,9 @@ Partial Class FrmSilsa
         '
         'BtnPSearch
         '
-        Me.BtnPSearch.Location = New System.Drawing.Point(184, 58)
+        Me.BtnPSearch.Location = New System.Drawing.Point(184, 56)
         Me.BtnPSearch.Name = "BtnPSearch"
-        Me.BtnPSearch.Size = New System.Drawing.Size(50, 21)
+        Me.BtnPSearch.Size = New System.Drawing.Size(50, 25)
         Me.BtnPSearch.Text = "검색"
         Me.BtnPSearch.BackColor = System.Drawing.Color.LightSteelBlue
         Me.BtnPSearch.ForeColor = System.Drawing.Color.Black
@@ -196,18 +196,18 @@ Partial Class FrmSilsa
         '
         'BtnSave
         '
-        Me.BtnSave.Location = New System.Drawing.Point(124, 272)
+        Me.BtnSave.Location = New System.Drawing.Point(114, 244)
         Me.BtnSave.Name = "BtnSave"
-        Me.BtnSave.Size = New System.Drawing.Size(54, 21)
+        Me.BtnSave.Size = New System.Drawing.Size(58, 25)
         Me.BtnSave.Text = "저장"
         Me.BtnSave.BackColor = System.Drawing.Color.LightSteelBlue
         Me.BtnSave.ForeColor = System.Drawing.Color.Black
         '
         'BtnClose
         '
-        Me.BtnClose.Location = New System.Drawing.Point(181, 272)
+        Me.BtnClose.Location = New System.Drawing.Point(176, 244)
         Me.BtnClose.Name = "BtnClose"
-        Me.BtnClose.Size = New System.Drawing.Size(54, 21)
+        Me.BtnClose.Size = New System.Drawing.Size(58, 25)
         Me.BtnClose.Text = "닫기"
         Me.BtnClose.BackColor = System.Drawing.Color.LightSteelBlue
         Me.BtnClose.ForeColor = System.Drawing.Color.Black
