@@ -63,6 +63,10 @@ Public Class EntryTests
         Click(m_Entry.imgBtnDel)
         Assert.Equal(0, GetSQLCount("sale", "1 = 1"))
         Assert.Equal(0, m_Entry.DGTrade.VisibleRowCount)
+        ' 신규 starts over without the partner.
+        Click(m_Entry.imgBtnTrans)
+        Assert.Equal("", m_Entry.txtCcode.Text)
+        Assert.Null(m_Entry.DGTrade.DataSource)
     End Sub
 
     <Fact>
