@@ -14,12 +14,6 @@ Namespace System.Data.SqlServerCe
             Inner = New SqliteConnection(SqlCeEngine.ToSqlite(connectionString))
         End Sub
 
-        Public ReadOnly Property State() As ConnectionState
-            Get
-                Return Inner.State
-            End Get
-        End Property
-
         Public Sub Open()
             Inner.Open()
         End Sub
@@ -39,9 +33,6 @@ Namespace System.Data.SqlServerCe
         Private m_Inner As New SqliteCommand()
         Private m_Connection As SqlCeConnection
         Private m_Parameters As New SqlCeParameterCollection(m_Inner)
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal commandText As String, ByVal connection As SqlCeConnection)
             Me.CommandText = commandText
