@@ -44,57 +44,31 @@ Public Class FrmMain2
         Next
     End Sub
 
-    Private Sub BtnEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEntry.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmMain
-        frm.Show()
-    End Sub
+    ''' <summary>Each menu button opens its screen.</summary>
+    Private Sub Screen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBasic.Click, BtnEntry.Click, BtnTrade.Click, _
+            BtnSilsa.Click, BtnMove.Click, BtnDetailPrint.Click, BtnMisu.Click, BtnBcode.Click, BtnOptions.Click
+        Dim frm As Form
 
-    Private Sub BtnBcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBcode.Click
         Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmBcode
-        frm.Show()
-    End Sub
-
-    Private Sub BtnTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTrade.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmTradeInfo
-        frm.Show()
-    End Sub
-
-    Private Sub BtnSilsa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSilsa.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmSilsa
-        frm.Show()
-    End Sub
-
-    Private Sub BtnMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMove.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmMove
-        frm.Show()
-    End Sub
-
-    Private Sub BtnBasic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBasic.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmBasic
-        frm.Show()
-    End Sub
-
-    Private Sub BtnDetailPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDetailPrint.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmDetailPrint
-        frm.Show()
-    End Sub
-
-    Private Sub BtnMisu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMisu.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmMisu
-        frm.Show()
-    End Sub
-
-    Private Sub BtnOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOptions.Click
-        Cursor.Current = Cursors.WaitCursor
-        Dim frm As New FrmOptions
+        If sender Is BtnBasic Then
+            frm = New FrmBasic
+        ElseIf sender Is BtnEntry Then
+            frm = New FrmMain
+        ElseIf sender Is BtnTrade Then
+            frm = New FrmTradeInfo
+        ElseIf sender Is BtnSilsa Then
+            frm = New FrmSilsa
+        ElseIf sender Is BtnMove Then
+            frm = New FrmMove
+        ElseIf sender Is BtnDetailPrint Then
+            frm = New FrmDetailPrint
+        ElseIf sender Is BtnMisu Then
+            frm = New FrmMisu
+        ElseIf sender Is BtnBcode Then
+            frm = New FrmBcode
+        Else
+            frm = New FrmOptions
+        End If
         frm.Show()
     End Sub
 

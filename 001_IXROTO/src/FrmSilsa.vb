@@ -16,14 +16,7 @@ Public Class FrmSilsa
     End Sub
 
     Private Sub BtnPSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPSearch.Click
-        Select Case Load_Product(DGProduct, TxtPName.Text)
-            Case Is > 1
-                PnlProduct.Visible = True
-            Case 0
-                MessageBox.Show("검색된 상품이 없습니다")
-            Case Else
-                Call SetProduct(0)
-        End Select
+        If Find_Product(DGProduct, TxtPName.Text, PnlProduct) Then Call SetProduct(0)
     End Sub
 
     Private Sub TxtPName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtPName.KeyDown

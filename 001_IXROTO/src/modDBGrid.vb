@@ -73,6 +73,22 @@ Module modDBGrid
         Load_Product = LoadGrid(DG, "product_m", New String() {"코드", "상품명", "규격", "단가", "매출단가"}, sql, "%" & sText & "%", sText)
     End Function
 
+    ''' <summary>
+    ''' Load_Product into DG: several products show the picker pnl, none says so. True for a single
+    ''' match (row 0).
+    ''' </summary>
+    Public Function Find_Product(ByVal DG As DataGrid, ByVal sText As String, ByVal pnl As Panel) As Boolean
+        Select Case Load_Product(DG, sText)
+            Case Is > 1
+                pnl.Visible = True
+            Case 0
+                MessageBox.Show("검색된 상품이 없습니다")
+            Case Else
+                Return True
+        End Select
+        Return False
+    End Function
+
     ''' <summary>The stock of a product in each storehouse: name, quantity.</summary>
     Public Function Load_StorageQty(ByVal DG As DataGrid, ByVal pcode As String) As Integer
         Dim sql As String = "SELECT h.name, i.qnt FROM invn_real AS i LEFT JOIN storehouse AS h ON i.scode = h.code " & _
