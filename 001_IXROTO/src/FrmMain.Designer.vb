@@ -210,7 +210,7 @@ Partial Public Class FrmMain
         Me.TabSelect.Controls.Add(Me.TabPage4)
         Me.TabSelect.Location = New System.Drawing.Point(0, 0)
         Me.TabSelect.Name = "TabSelect"
-        Me.TabSelect.Size = New System.Drawing.Size(240, 270)
+        Me.TabSelect.Size = New System.Drawing.Size(241, 274)
         Me.TabSelect.SelectedIndex = 0
         '
         'TabPage1
@@ -1011,7 +1011,7 @@ Partial Public Class FrmMain
         '
         'FrmMain
         '
-        Me.ClientSize = New System.Drawing.Size(240, 270)
+        Me.ClientSize = New System.Drawing.Size(241, 274)
         Me.Controls.Add(Me.TabSelect)
         Me.Name = "FrmMain"
         Me.Text = "등록관리"

@@ -23,6 +23,18 @@ Public Class FrmMain2
         g_Info = New FrmInfo
         g_Input = New FrmInput
         g_Tradeinfo = New FrmTradeInfo
+        AddHandler g_Info.Closing, AddressOf Switched_Closing
+        AddHandler g_Input.Closing, AddressOf Switched_Closing
+        AddHandler g_Tradeinfo.Closing, AddressOf Switched_Closing
+    End Sub
+
+    ''' <summary>
+    ''' The screens that switch among themselves through their menus are hidden, not closed, by their
+    ''' window's close button: the next switch shows them again.
+    ''' </summary>
+    Private Sub Switched_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        e.Cancel = True
+        CType(sender, Form).Visible = False
     End Sub
 
     ''' <summary>

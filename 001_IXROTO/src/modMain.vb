@@ -183,8 +183,12 @@ Module modMain
     Public Sub FormInit(ByVal frm As System.Windows.Forms.Form)
         ' NOTE: 폼의 기본크기를 조정합니다.
         frm.Size = New System.Drawing.Size(244, 325)
-        ' The size is fixed at 244x325, and the negative Y places the top 24 pixels of the form
+        ' The size is 244x325, widened to the PDA's 240-pixel client where the window border takes
+        ' more, taller by the menu bar where the form has one (on the PDA the menu bar stands apart
+        ' at the foot of the screen), and the negative Y places the top 24 pixels of the form
         ' above the screen.
+        frm.Width += 240 - frm.ClientSize.Width
+        If frm.Menu IsNot Nothing Then frm.Height += SystemInformation.MenuHeight
         frm.Location = New System.Drawing.Point(0, -24)
 
         frm.Text = g_sProjectName
