@@ -284,6 +284,7 @@ Partial Public Class FrmMain
             txtCName.Text = ""
             If Not Traderdt.DataSet Is Nothing Then Traderdt.DataSet.Clear()
             DGTrade.DataSource = Nothing
+            m_RowCount = 0
             txtCName.Focus()
         Else
             txtPName.Focus()
@@ -375,7 +376,9 @@ Partial Public Class FrmMain
         m_cboCtrlSetPort.SelectedIndex = Val(GetOptionValue("SetPort", "1"))
         m_cboCtrlBaud.SelectedIndex = Val(GetOptionValue("BaudRate", "0"))
         m_cboCtrlProtocol.SelectedIndex = Val(GetOptionValue("SetProtcol", "0"))
-        m_cboCtrlSetPrinter.SelectedIndex = Val(GetOptionValue("Printer", "0"))
+        ' 환경설정 keeps its own printer kinds under the same key: none of these three is chosen then.
+        Dim iPrinter As Integer = Val(GetOptionValue("Printer", "0"))
+        m_cboCtrlSetPrinter.SelectedIndex = If(iPrinter < m_cboCtrlSetPrinter.Items.Count, iPrinter, -1)
         txtAccnum.Text = GetOptionValue("AccountNum", "")
         pnlPrint.Location = New Point(0, 0)
         pnlPrint.Visible = True
@@ -385,7 +388,7 @@ Partial Public Class FrmMain
         SetOptionValue("SetPort", m_cboCtrlSetPort.SelectedIndex.ToString)
         SetOptionValue("BaudRate", m_cboCtrlBaud.SelectedIndex.ToString)
         SetOptionValue("SetProtcol", m_cboCtrlProtocol.SelectedIndex.ToString)
-        SetOptionValue("Printer", m_cboCtrlSetPrinter.SelectedIndex.ToString)
+        If m_cboCtrlSetPrinter.SelectedIndex >= 0 Then SetOptionValue("Printer", m_cboCtrlSetPrinter.SelectedIndex.ToString)
         SetOptionValue("AccountNum", txtAccnum.Text)
         pnlPrint.Visible = False
     End Sub
@@ -569,21 +572,25 @@ Partial Public Class FrmMain
             MessageBox.Show("출력할 데이터가 없습니다.")
             Exit Sub
         End If
-        ' 1 연결, -1 이미 연결됨
-        Dim RetVal As Integer = Connect_Printer()
-        If RetVal <> 1 And RetVal <> -1 Then
-            MessageBox.Show("프린터 연결에 실패했습니다.")
-            Exit Sub
-        End If
-        For Each sLine As String In Receipt_Lines(dTotal)
-            nStatus = FrmInput.Save_Spool(sLine & vbLf, 0, False)
-        Next
-        nStatus = FrmInput.Save_Spool(vbLf & vbLf, 0, False)
-        If FrmInput.Print_Spool(False) > 0 Then
-            MessageBox.Show("출력 데이타 전송" & nStatus.ToString & "Byte")
-        Else
-            MessageBox.Show("출력에 실패했습니다.")
-        End If
+        Try
+            ' 1 연결, -1 이미 연결됨
+            Dim RetVal As Integer = Connect_Printer()
+            If RetVal <> 1 And RetVal <> -1 Then
+                MessageBox.Show("프린터 연결에 실패했습니다.")
+                Exit Sub
+            End If
+            For Each sLine As String In Receipt_Lines(dTotal)
+                nStatus = FrmInput.Save_Spool(sLine & vbLf, 0, False)
+            Next
+            nStatus = FrmInput.Save_Spool(vbLf & vbLf, 0, False)
+            If FrmInput.Print_Spool(False) > 0 Then
+                MessageBox.Show("출력 데이타 전송" & nStatus.ToString & "Byte")
+            Else
+                MessageBox.Show("출력에 실패했습니다.")
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 #End Region
 

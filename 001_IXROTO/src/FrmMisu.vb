@@ -32,6 +32,8 @@ Public Class FrmMisu
         DTdate2.Value = Format(Now, "yyyy-MM-dd")
 
         Me.Show()
+        ' The user starts at the 상호 box; an empty DGMain that held the focus would throw on leaving it.
+        txtCName.Focus()
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
     End Sub

@@ -441,6 +441,12 @@ Imports System.Threading
         Call OpenScreen(New FrmInfo)
     End Sub
 
+    Private Sub MenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
+        Dim frm As New FrmInfo
+        Call OpenScreen(frm)
+        frm.cboGu.SelectedIndex = 1
+    End Sub
+
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         Call OpenScreen(New FrmMain)
     End Sub

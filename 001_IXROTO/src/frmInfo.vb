@@ -118,8 +118,8 @@ Public Class FrmInfo
             txtFax.Text = array(3)
             txtBnum.Text = array(4)
             txtDep.Text = array(5)
-            txtLimit.Text = Format(array(7), "#,##0")
-            txtSale.Text = Format(array(6), "#,##0")
+            txtLimit.Text = Format(Val(array(7)), "#,##0")
+            txtSale.Text = Format(Val(array(6)), "#,##0")
             txtZip.Text = array(8)
             ' The two address columns are joined with no separator.
             txtAddress.Text = array(9) & array(10)

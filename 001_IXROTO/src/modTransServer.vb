@@ -41,6 +41,8 @@ Module modTransServer
 
     Public Function GetTransDate2(ByVal sBarcode As String) As String
         GetTransDate2 = GetSQLResult(g_sLogginID & vbTab & g_sUsercode & vbTab & "700" & vbTab & "0" & vbCr & sBarcode)
+        ' A barcode the PC did not take is an error, its reason the message, for the caller to show.
+        If Left(GetTransDate2, 1) = "e" Then Throw New Exception(Mid(GetTransDate2, 2))
     End Function
 
     '///////////////////////////////////////////////////////////////////////////////////////////////////

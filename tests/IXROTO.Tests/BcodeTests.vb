@@ -28,4 +28,23 @@ Public Class BcodeTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BarcodeStaysWithTheReasonWhenThePcDoesNotAnswer()
+        NewDatabase()
+        Dim closed As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        closed.Start()
+        SetRegeditValue("ServerIP", "127.0.0.1")
+        SetRegeditValue("ServerPort", CType(closed.LocalEndpoint, Net.IPEndPoint).Port.ToString())
+        closed.Stop()
+        Using catcher As New MessageCatcher, menu As New FrmMain2
+            Click(menu.BtnBcode)
+            Using scanner As FrmBcode = Application.OpenForms.OfType(Of FrmBcode)().Single()
+                scanner.TxtBcode.Text = "8801234567893"
+                Click(scanner.BtnSend)
+                Assert.Equal("8801234567893", scanner.TxtBcode.Text)
+                Assert.NotEmpty(catcher.Messages.Single())
+            End Using
+        End Using
+    End Sub
+
 End Class

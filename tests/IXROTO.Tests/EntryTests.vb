@@ -199,6 +199,33 @@ Public Class EntryTests
         Assert.Contains(device & "계  좌: 국민 123-456", lines)
     End Sub
 
+    <Theory>
+    <InlineData("0")>
+    <InlineData("2")>
+    Public Sub ReceiptAfterNewSaysThereIsNothingToPrint(ByVal printer As String)
+        SetOptionValue("Printer", printer)
+        SaveLine("한빛", "라면", "2")
+        Click(m_Entry.imgBtnTrans)
+        Click(m_Entry.imgBtnCashPrint)
+        Assert.Equal({"출력할 데이터가 없습니다."}, catcher.Messages)
+        Assert.Equal("", IO.File.ReadAllText(m_Printed))
+    End Sub
+
+    <Fact>
+    Public Sub PrinterPanelKeepsAnotherScreensPrinterKindAndTheReceiptPrintsNothing()
+        SetOptionValue("Printer", "7")
+        m_Entry.TabSelect.SelectedIndex = 3
+        Click(m_Entry.btnPritenOpt)
+        Assert.True(m_Entry.pnlPrint.Visible)
+        Assert.Equal(-1, m_Entry.m_cboCtrlSetPrinter.SelectedIndex)
+        Click(m_Entry.btnClose)
+        Assert.Equal("7", GetOptionValue("Printer"))
+        SaveLine("한빛", "라면", "2")
+        Click(m_Entry.imgBtnCashPrint)
+        Assert.Empty(catcher.Messages)
+        Assert.Equal("", IO.File.ReadAllText(m_Printed))
+    End Sub
+
     <Fact>
     Public Sub PreviewShowsTheSaleAndPrintsItOnTheTalbevanPrinter()
         SetOptionValue("PrintPreviewUse", "True")

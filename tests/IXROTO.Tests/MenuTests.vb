@@ -35,13 +35,14 @@ Public Class MenuTests
     <InlineData("FrmOptions", "MenuItem8", "FrmSilsa")>
     <InlineData("FrmOptions", "MenuItem11", "FrmDetailPrint")>
     <InlineData("FrmOptions", "MenuItem13", "FrmInfo")>
+    <InlineData("FrmOptions", "MenuItem14", "FrmInfo")>
     Public Sub MenuItemClosesTheScreenAndOpensItsTarget(ByVal screen As String, ByVal item As String, ByVal target As String)
         Dim form As Form = CType(Activator.CreateInstance(GetType(FrmMain2).Assembly.GetType("IXROTO." & screen)), Form)
         form.Show()
         Click(form.GetType().GetProperty(item, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(form))
         Assert.True(form.IsDisposed)
         Dim opened As Form = Application.OpenForms.Cast(Of Form)().Last(Function(f) f.GetType().Name = target)
-        If item = "MenuItem12" And screen = "FrmDetailPrint" Or item = "MenuItem13" And screen = "FrmBasic" Then
+        If item = "MenuItem12" And screen = "FrmDetailPrint" Or item = "MenuItem13" And screen = "FrmBasic" Or item = "MenuItem14" Then
             Assert.Equal(1, CType(opened, FrmInfo).cboGu.SelectedIndex)
         End If
     End Sub

@@ -98,10 +98,13 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub MisuTableHasAPartnerRowEachAndATotalRow()
+    Public Sub MisuOpensOnThePartnerBoxAndItsTableHasAPartnerRowEachAndATotalRow()
         Dim menu As New FrmMain2
         Click(menu.BtnMisu)
         Dim misu As FrmMisu = Opened(Of FrmMisu)()
+        ' It opens on the partner box; the focus leaves it as a click on 조회 moves it.
+        Assert.Same(misu.txtCName, misu.ActiveControl)
+        misu.btnSearch.Select()
         Click(misu.btnSearch)
         Dim table As DataTable = CType(misu.DGMain.DataSource, DataTable)
         Assert.Equal(4, table.Rows.Count)
