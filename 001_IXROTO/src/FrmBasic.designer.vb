@@ -1002,6 +1002,7 @@ Partial Class FrmBasic
         Me.DGBProduct.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular)
         Me.DGBProduct.Location = New System.Drawing.Point(2, 2)
         Me.DGBProduct.Name = "DGBProduct"
+        Me.DGBProduct.ReadOnly = True
         Me.DGBProduct.Size = New System.Drawing.Size(228, 212)
         Me.DGBProduct.TabIndex = 4
         '

@@ -224,6 +224,7 @@ Partial Class FrmMisu
         Me.DGMain.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular)
         Me.DGMain.Location = New System.Drawing.Point(2, 2)
         Me.DGMain.Name = "DGMain"
+        Me.DGMain.ReadOnly = True
         Me.DGMain.Size = New System.Drawing.Size(228, 190)
         Me.DGMain.TabIndex = 28
         '

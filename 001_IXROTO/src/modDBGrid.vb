@@ -7,7 +7,8 @@ Module modDBGrid
 
     ''' <summary>
     ''' Fills a new table named sTable with the rows of a local query, shows it in DG and returns
-    ''' the row count (0 on failure).
+    ''' the row count (0 on failure). The loaders' grids are read-only before their table is
+    ''' shown, so that they have no new-row line, as the PDA's DataGrid has none.
     ''' </summary>
     Public Function LoadGrid(ByVal DG As DataGrid, ByVal sTable As String, ByVal sColumns() As String, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
         Dim cn As SqlCeConnection = Nothing
@@ -29,6 +30,7 @@ Module modDBGrid
                 Loop
                 dr.Close()
             End If
+            DG.ReadOnly = True
             DG.DataSource = dt
             LoadGrid = dt.Rows.Count
         Catch ex As Exception
@@ -134,6 +136,7 @@ Module modDBGrid
             Next
         End If
         If dt.DataSet Is Nothing Then ds.Tables.Add(dt)
+        DG.ReadOnly = True
         DG.DataSource = dt
     End Sub
 
@@ -175,6 +178,7 @@ Module modDBGrid
                 dt.Rows.Add(sLine.Split(Chr(9)))
             Next
         End If
+        DG.ReadOnly = True
         DG.DataSource = dt
         LoadPCGrid = dt.Rows.Count
     End Function

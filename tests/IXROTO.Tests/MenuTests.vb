@@ -8,6 +8,9 @@ Public Class MenuTests
     Public Sub New()
         NewDatabase()
         SQLEXECUTE("INSERT INTO storehouse (code, name) VALUES (1, '본창고')")
+        ' 기초관리 opens on its partner list, which Mono's read-only DataGrid can't enter while it
+        ' is empty (the running program's UnhandledException handler passes over that).
+        SQLEXECUTE("INSERT INTO customer (code, compname, part) VALUES ('C1', '한빛상사', 1), ('C2', '동해유통', 0)")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

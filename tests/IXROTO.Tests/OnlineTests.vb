@@ -179,6 +179,14 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub InputDeleteWithNoLinesChangesNothing()
+        g_Input.Show()
+        Click(g_Input.btnDelete)
+        Assert.Empty(CType(g_Input.DGTrade.DataSource, DataTable).Rows)
+        Assert.Empty(catcher.Messages)
+    End Sub
+
+    <Fact>
     Public Sub InputPrintsAReceiptOnTheIrdaPrinterAndSwitchesScreens()
         Dim printed As String = IO.Path.GetTempFileName()
         Environment.SetEnvironmentVariable("IXROTO_PRINTER_OUT", printed)
