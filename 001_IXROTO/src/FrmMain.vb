@@ -104,6 +104,12 @@ Partial Public Class FrmMain
                 txtCName.Focus()
         End Select
     End Sub
+
+    Private Sub cbDate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDate.SelectedIndexChanged
+        ' 납품일 shows the delivery date's picker (pdate), 주문일 the order date's (odate).
+        dtPDate.Visible = (cbDate.SelectedIndex = 0)
+        dtODate.Visible = Not dtPDate.Visible
+    End Sub
     Private Sub imgBtnCSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgBtnCSearch.Click
         Dim retval As Integer = Load_Customer(DGCustomer, txtCName.Text, m_sTranBuySale)
 

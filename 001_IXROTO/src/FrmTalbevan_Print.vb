@@ -333,6 +333,8 @@ Public Class FrmTalbevan_Print
                 s6 = rs.Item(1)
                 s3 = rs.Item(2)
                 s4 = rs.Item(3)
+                ' The partner's query below reads its own address into s3 and s4.
+                sTmp = s3 & s4
                 sTmp8 = rs.Item(4)
                 sTmp9 = rs.Item(5)
 
@@ -382,7 +384,7 @@ Public Class FrmTalbevan_Print
             cPrinter.Prt_PrintText("사업자  NO: " & sTmp9 & vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("대  표  자: " & s6 & vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("담  당  자: " & s9 & vbCrLf, TextStyle.Normal)
-            cPrinter.Prt_PrintText("주       소: " & s3 & s4 & vbCrLf, TextStyle.Normal)
+            cPrinter.Prt_PrintText("주       소: " & sTmp & vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("전화 번호: " & sTmp8 & vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("==========================================" & vbCrLf, TextStyle.Normal)
 

@@ -683,10 +683,10 @@ Module modMain
         Dim s1 As String
         s1 = sField.PadRight(iLen).Substring(0, iLen)
         ' The target width is iLen+4 bytes, not iLen*2. Each double-byte character in the cut text
-        ' uses up one of the four spare bytes, so at most four such characters fit. A fifth makes
-        ' the space count negative and New String throws. Example with iLen 6: "ABC" pads to 6
+        ' uses up one of the four spare bytes, so at most four such characters fit; a text with
+        ' more already fills the width and gets no spaces. Example with iLen 6: "ABC" pads to 6
         ' characters (6 bytes), then gets 4 more spaces for 10 bytes.
-        RPadi = s1 + New String(Convert.ToChar(" "), iLen * 1 + 4 - Encoding.Default.GetByteCount(s1))
+        RPadi = s1 + New String(Convert.ToChar(" "), Math.Max(0, iLen * 1 + 4 - Encoding.Default.GetByteCount(s1)))
     End Function
 
     ' TRANSFER DATA -------------------------------------------

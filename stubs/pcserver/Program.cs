@@ -179,6 +179,17 @@ class PcServer
         return (ParseNumber(line[3]) * ParseNumber(line[4])).ToString(CultureInfo.InvariantCulture);
     }
 
+    static double TaxMode(string table, string code)
+    {
+        List<string[]> rows = Rows("SELECT taxmode FROM " + table + " WHERE code = ?", new[] { code });
+        return rows.Count == 0 ? 0 : ParseNumber(rows[0][0]);
+    }
+
+    static string Number(double value)
+    {
+        return value.ToString(CultureInfo.InvariantCulture);
+    }
+
     static double ParseNumber(string text)
     {
         double value;
@@ -193,9 +204,16 @@ class PcServer
         {
             foreach (string[] line in Lines(body))
             {
-                string amount = Amount(line);
-                Run("INSERT INTO " + table + " (scode, ccode, pcode, pname, pnorm, qnt, price, amount, tax, total, dealdate) VALUES (?, ?, ?, ?, ?, ?, ?, ?, 0, ?, ?)",
-                    new[] { line[5], line[7], line[8], line[1], line[2], line[3], line[4], amount, amount, today });
+                double total = ParseNumber(line[3]) * ParseNumber(line[4]), tax = 0;
+                // The PDA's GetCalcVat rule: a product of taxmode 0 has no tax; else the partner's
+                // taxmode: 1 the 10 % inside quantity x price, 2 on top; rounded to whole won.
+                if (TaxMode("product_m", line[8]) != 0)
+                {
+                    if (TaxMode("customer", line[7]) == 1) tax = Math.Round(total / 11);
+                    else if (TaxMode("customer", line[7]) == 2) { tax = Math.Round(total / 10); total += tax; }
+                }
+                Run("INSERT INTO " + table + " (scode, ccode, pcode, pname, pnorm, qnt, price, amount, tax, total, dealdate) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
+                    new[] { line[5], line[7], line[8], line[1], line[2], line[3], line[4], Number(total - tax), Number(tax), Number(total), today });
             }
             transaction.Commit();
         }

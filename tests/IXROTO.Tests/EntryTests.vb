@@ -98,6 +98,16 @@ Public Class EntryTests
     End Sub
 
     <Fact>
+    Public Sub OrderDateIsPickedUnderItsKind()
+        m_Entry.cbWhere.SelectedIndex = 0
+        m_Entry.cbDate.SelectedIndex = 1
+        Dim picker As DateTimePicker = {m_Entry.dtPDate, m_Entry.dtODate}.Single(Function(p) p.Visible)
+        picker.Value = New Date(2026, 12, 7)
+        SaveLine("한빛", "생수", "1")
+        Assert.Equal("2026-12-07", Scalar("SELECT odate FROM order_m"))
+    End Sub
+
+    <Fact>
     Public Sub PartnerAndProductSearchesPickOrSay()
         m_Entry.txtPName.Text = "라면"
         Enter(m_Entry.txtPName)
@@ -232,6 +242,9 @@ Public Class EntryTests
         Option_Check()
         SaveLine("한빛", "라면", "2")
         SaveLine("한빛", "생수", "1")
+        ' Five Hangul in 상품명/규격 fill the receipt's column.
+        SQLEXECUTE("INSERT INTO product_m (code, bcode, name, norm, buyprice, saleprice, taxmode) VALUES ('P3', '', '고등어', '1마리', 2000, 3000, 1)")
+        SaveLine("한빛", "고등어", "4")
         Click(m_Entry.imgBtnCashPrint)
         Dim preview As FrmTalbevan_Print = Application.OpenForms.OfType(Of FrmTalbevan_Print)().Single()
         Assert.Contains("라면", preview.txtPreview.Text)
@@ -239,6 +252,9 @@ Public Class EntryTests
         Assert.Equal({"인쇄시작", "인쇄끝"}, catcher.Messages)
         Dim printed As String = IO.File.ReadAllText(m_Printed)
         Assert.Contains("8801234567893", printed)
+        Assert.Contains("주       소: 서울시2층", printed)
+        Assert.Contains("고등어/1마리", printed)
+        Assert.Matches("합계: +14,500", printed)
         Assert.False(preview.Visible)
         preview.Dispose()
     End Sub
