@@ -207,11 +207,9 @@ class PcServer
                 double total = ParseNumber(line[3]) * ParseNumber(line[4]), tax = 0;
                 // The PDA's GetCalcVat rule: a product of taxmode 0 has no tax; else the partner's
                 // taxmode: 1 the 10 % inside quantity x price, 2 on top; rounded to whole won.
-                if (TaxMode("product_m", line[8]) != 0)
-                {
-                    if (TaxMode("customer", line[7]) == 1) tax = Math.Round(total / 11);
-                    else if (TaxMode("customer", line[7]) == 2) { tax = Math.Round(total / 10); total += tax; }
-                }
+                double taxmode = TaxMode("product_m", line[8]) == 0 ? 0 : TaxMode("customer", line[7]);
+                if (taxmode == 1) tax = Math.Round(total / 11);
+                else if (taxmode == 2) { tax = Math.Round(total / 10); total += tax; }
                 Run("INSERT INTO " + table + " (scode, ccode, pcode, pname, pnorm, qnt, price, amount, tax, total, dealdate) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)",
                     new[] { line[5], line[7], line[8], line[1], line[2], line[3], line[4], Number(total - tax), Number(tax), Number(total), today });
             }
