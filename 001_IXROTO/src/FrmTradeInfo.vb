@@ -29,6 +29,9 @@ Public Class FrmTradeInfo
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         If Not Traderdt.DataSet Is Nothing Then
+            ' The grid is off its table while the table changes (LoadPCGrid shows it again):
+            ' Mono's read-only DataGrid stops following clicks when its shown table changes.
+            Me.DGTradeSearch.DataSource = Nothing
             Traderdt.DataSet.Clear()
         End If
         Dim StrDate As String = m_picker.Value.ToShortDateString
@@ -74,7 +77,9 @@ Public Class FrmTradeInfo
     Private Sub cboWhere_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboWhere.SelectedIndexChanged
 
         If Not Traderdt.DataSet Is Nothing Then
+            Me.DGTradeSearch.DataSource = Nothing
             Traderdt.DataSet.Clear()
+            Me.DGTradeSearch.DataSource = Traderdt
         End If
 
         Select Case Me.cboWhere.SelectedIndex
@@ -215,6 +220,10 @@ Public Class FrmTradeInfo
             MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
             If Data_Del(m_tTbl, " " & m_code & " = '" & code.Replace("'", "''") & "'") Then
                 If Me.DGTradeSearch.VisibleRowCount > 0 Then dataset.Tables("TradeSearch").Rows(Me.DGTradeSearch.CurrentCell.RowNumber).Delete()
+                ' The grid shows its table anew after the current row went, or Mono's read-only
+                ' DataGrid stops following clicks.
+                Me.DGTradeSearch.DataSource = Nothing
+                Me.DGTradeSearch.DataSource = Traderdt
                 MessageBox.Show("삭제 되었습니다")
             Else
                 MessageBox.Show("삭제에 실패했습니다.")

@@ -195,7 +195,11 @@ Public Class FrmInput
             dr.Item(7) = txtCcode.Text
             dr.Item(8) = txtPCode.Text
 
+            ' The grid is off its table while the table changes: Mono's read-only DataGrid
+            ' stops following clicks when its shown table changes.
+            DGTrade.DataSource = Nothing
             Traderdt.Rows.Add(dr)
+            DGTrade.DataSource = Traderdt
             Call cleartext()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -204,8 +208,10 @@ Public Class FrmInput
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         ' The row is chosen by the grid's current row number and removed, so 전송 and the receipt,
-        ' which count Traderdt.Rows, no longer see it.
+        ' which count Traderdt.Rows, no longer see it. The grid then shows its table anew.
         If DGTrade.VisibleRowCount > 0 Then tradeDataSet.Tables("Trader").Rows.RemoveAt(DGTrade.CurrentCell.RowNumber)
+        DGTrade.DataSource = Nothing
+        DGTrade.DataSource = Traderdt
     End Sub
 
     Private Sub DGTrade_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DGTrade.GotFocus
@@ -217,7 +223,9 @@ Public Class FrmInput
             txtCcode.Text = ""
             txtCName.Text = ""
             ' Clearing the DataSet removes all lines in the grid, not only the current entry.
+            DGTrade.DataSource = Nothing
             If Not Traderdt.DataSet Is Nothing Then Traderdt.DataSet.Clear()
+            Call Load_Trader(DGTrade, tradeDataSet, Traderdt)
             txtCName.Focus()
         Else
             txtPName.Focus()

@@ -164,8 +164,12 @@ Module modDBGrid
     ' 처리내역 (PC) : 주문 0 주문일자 / 1 납품일자, 2 매입, 3 매출
     '///////////////////////////////////////////////////////////////////////////////////////////////////
 
-    ''' <summary>Fills dt from a PC reply ("s", rows by CR, fields by TAB) and shows it in DG.</summary>
+    ''' <summary>
+    ''' Fills dt from a PC reply ("s", rows by CR, fields by TAB) and shows it in DG, DG off dt
+    ''' meanwhile: Mono's read-only DataGrid stops following clicks when its shown table changes.
+    ''' </summary>
     Private Function LoadPCGrid(ByVal DG As DataGrid, ByVal dt As DataTable, ByVal sColumns() As String, ByVal sReply As String) As Integer
+        DG.DataSource = Nothing
         dt.Rows.Clear()
         dt.Columns.Clear()
         For Each sCol As String In sColumns

@@ -76,6 +76,19 @@ Public Class OnlineTests
     End Sub
 
     <Fact>
+    Public Sub TradeInfoDeletesTheRowPickedAfterASecondSearch()
+        Dim trade As FrmTradeInfo = g_Tradeinfo
+        trade.Show()
+        trade.cboWhere.SelectedIndex = 3
+        Click(trade.btnSearch)
+        Click(trade.btnSearch)
+        trade.DGTradeSearch.CurrentCell = New DataGridCell(1, 0)
+        catcher.Answer = DialogResult.Yes
+        Click(trade.btnDelete)
+        Assert.Equal({"0", "1"}, {pc.Scalar("SELECT COUNT(*) FROM sale WHERE code = 2"), pc.Scalar("SELECT COUNT(*) FROM sale WHERE code = 1")})
+    End Sub
+
+    <Fact>
     Public Sub TradeInfoFindsOrdersByEitherDateShowsAndDeletesOne()
         Dim trade As FrmTradeInfo = g_Tradeinfo
         trade.Show()
@@ -160,6 +173,7 @@ Public Class OnlineTests
         AddLine(input, "한빛상사", "생수", "9")
         input.DGTrade.CurrentCell = New DataGridCell(2, 0)
         Click(input.btnDelete)
+        Assert.Equal({"2", "3"}, Cells(input.DGTrade, 3))
         Click(input.btnTrans)
         Assert.Equal({"전송되었습니다"}, catcher.Messages)
         Assert.Equal("3", pc.Scalar("SELECT COUNT(*) FROM sale WHERE ccode = 'C1' AND dealdate = '" & Today & "'"))
