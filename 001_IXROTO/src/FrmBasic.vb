@@ -300,6 +300,7 @@ Public Class FrmBasic
                     dr2(3) = DR("price")
                     dr2(4) = DR("qnt")
                     dt1.Rows.Add(dr2)
+                    iCnt += 1
 
                     If iCnt > g_nMaxLine Then
                         Exit While
@@ -438,6 +439,8 @@ Public Class FrmBasic
             txtDep.Text = Format(Val(salemoney + dNowSaleMoney - nowjego) - Val(buymoney + dNowBuyMoney), "#,##0.###")
 
         Catch ex As Exception
+            If DR IsNot Nothing Then DR.Close()
+            If Db IsNot Nothing Then Db.Close()
             MessageBox.Show(ex.Message)
         End Try
 
@@ -591,6 +594,8 @@ Public Class FrmBasic
             FrmMisuDetail.ShowDialog()
 
         Catch ex As Exception
+            If DR IsNot Nothing Then DR.Close()
+            If Db IsNot Nothing Then Db.Close()
             MessageBox.Show(ex.Message)
         End Try
 

@@ -370,6 +370,8 @@ Public Class FrmDetailPrint
                     sGubun = "현금"
                 ElseIf Val(PrintDR.Item("type").ToString) = 5 Then
                     sGubun = "카드"
+                Else
+                    sGubun = ""
                 End If
                 price = Val(PrintDR.Item("price").ToString)
                 dcstr = Val(PrintDR.Item("dc").ToString)

@@ -143,8 +143,8 @@ Partial Public Class FrmMain
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            rd.Close()
-            pConn.Close()
+            If rd IsNot Nothing Then rd.Close()
+            If pConn IsNot Nothing Then pConn.Close()
         End Try
     End Sub
     Private Sub Load_Product_Detail(ByVal pcode As String)
@@ -171,8 +171,8 @@ Partial Public Class FrmMain
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            rd.Close()
-            pConn.Close()
+            If rd IsNot Nothing Then rd.Close()
+            If pConn IsNot Nothing Then pConn.Close()
         End Try
         ' Stock by storage is loaded after the reader and connection are closed. It runs even when
         ' the detail query failed.
@@ -260,8 +260,8 @@ Partial Public Class FrmMain
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            rd.Close()
-            pConn.Close()
+            If rd IsNot Nothing Then rd.Close()
+            If pConn IsNot Nothing Then pConn.Close()
         End Try
 
     End Sub
@@ -485,7 +485,7 @@ Partial Public Class FrmMain
         End Select
 
         ' The value returned by Init_Printer is passed straight back to the caller.
-        RetVal = FrmInput.Init_Printer(myPort, myRate, True)
+        RetVal = FrmInput.Init_Printer(myPort, myRate, myChecksum)
         Return RetVal
     End Function
     Private Sub imgBtnCashPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles imgBtnCashPrint.Click

@@ -48,8 +48,8 @@ Partial Public Class FrmMain
             cbStorage.SelectedIndex = 0
         Catch ex As Exception
         Finally
-            dr.Close()
-            cn.Close()
+            If dr IsNot Nothing Then dr.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -220,9 +220,10 @@ Partial Public Class FrmMain
             ' base 1000 and one partner price 900 shows 900.
             DdPrice.Text = DdPrice.Items(DdPrice.Items.Count - 1).ToString  '가격
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
-            dr.Close()
-            cn.Close()
+            If dr IsNot Nothing Then dr.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -254,20 +255,19 @@ Partial Public Class FrmMain
                 sql = sql & " INSERT INTO order_m (ccode, cname, pcode, pname, pnorm, qnt, price, amount, tax, total, odate, pdate, otime) "
                 sql = sql & " VALUES ('" & txtCcode.Text.Replace("'", "''") & "', '" & txtCName.Text.Replace("'", "''") & "', '" & txtPCode.Text.Replace("'", "''") & "', " & _
                             " '" & txtPName.Text.Replace("'", "''") & "', '" & txtPNorm.Text.Replace("'", "''") & "', " & qnty & ", " & price & ", " & _
-                            Amount & ", " & tax & ", " & Total & ", '" & DataFormatChange(dtODate.Value.ToShortDateString) & "', '" & DataFormatChange(dtPDate.Value.ToShortDateString) & "', '" & Format(Now, "yyMMddhhmm") & "')"
+                            Amount & ", " & tax & ", " & Total & ", '" & DataFormatChange(dtODate.Value.ToShortDateString) & "', '" & DataFormatChange(dtPDate.Value.ToShortDateString) & "', '" & Format(Now, "yyMMddHHmm") & "')"
             Case "buy"
                 sql = sql & " INSERT INTO buy (scode, ccode, cname, pcode, pname, pnorm, qnt, price, amount, tax, total, dealdate, dealtime) "
-                ' The storage code saved is the list position plus one (third entry gives 3), not
-                ' the code read from storehouse, so saved rows name the intended storehouse only
-                ' while the list order from Load_Storage lines up with those codes.
-                sql = sql & " VALUES (" & cbStorage.SelectedIndex + 1 & ", '" & txtCcode.Text.Replace("'", "''") & "', '" & txtCName.Text.Replace("'", "''") & "', '" & txtPCode.Text.Replace("'", "''") & "', " & _
+                ' The storage code saved is the code that Load_Storage put before the name in the
+                ' chosen entry ("5 차량" gives 5).
+                sql = sql & " VALUES (" & Val(Split(cbStorage.Text, " ")(0)) & ", '" & txtCcode.Text.Replace("'", "''") & "', '" & txtCName.Text.Replace("'", "''") & "', '" & txtPCode.Text.Replace("'", "''") & "', " & _
                             " '" & txtPName.Text.Replace("'", "''") & "', '" & txtPNorm.Text.Replace("'", "''") & "', " & qnty & ", " & price & ", " & _
-                            Amount & ", " & tax & ", " & Total & ", '" & Format(Now, "yyyy-MM-dd") & "', '" & Format(Now, "hhmm") & "')"
+                            Amount & ", " & tax & ", " & Total & ", '" & Format(Now, "yyyy-MM-dd") & "', '" & Format(Now, "HHmm") & "')"
             Case "sale"
                 sql = sql & " INSERT INTO sale (scode, ccode, cname, pcode, pname, pnorm, qnt, price, amount, tax, total, dealdate, dealtime) "
-                sql = sql & " VALUES (" & cbStorage.SelectedIndex + 1 & ", '" & txtCcode.Text.Replace("'", "''") & "', '" & txtCName.Text.Replace("'", "''") & "', '" & txtPCode.Text.Replace("'", "''") & "', " & _
+                sql = sql & " VALUES (" & Val(Split(cbStorage.Text, " ")(0)) & ", '" & txtCcode.Text.Replace("'", "''") & "', '" & txtCName.Text.Replace("'", "''") & "', '" & txtPCode.Text.Replace("'", "''") & "', " & _
                             " '" & txtPName.Text.Replace("'", "''") & "', '" & txtPNorm.Text.Replace("'", "''") & "', " & qnty & ", " & price & ", " & _
-                            Amount & ", " & tax & ", " & Total & ", '" & Format(Now, "yyyy-MM-dd") & "', '" & Format(Now, "hhmm") & "')"
+                            Amount & ", " & tax & ", " & Total & ", '" & Format(Now, "yyyy-MM-dd") & "', '" & Format(Now, "HHmm") & "')"
         End Select
 
         If SQLEXECUTE(sql) = False Then
@@ -338,6 +338,8 @@ Partial Public Class FrmMain
         txtPCode.Text = DGProduct.Item(selRow, 0).ToString
         txtPName.Text = DGProduct.Item(selRow, 1).ToString
         txtPNorm.Text = DGProduct.Item(selRow, 2).ToString
+        DdPrice.SelectedIndex = -1 ' Mono keeps the old selection through Items.Clear
+        DdPrice.Items.Clear()
         DdPrice.Items.Add(DGProduct.Item(selRow, 3).ToString)
         Call Load_MultiPrice()
         txtQty.Focus()
@@ -423,7 +425,7 @@ Partial Public Class FrmMain
         End If
         ' 현금(type 1) 입금, 오늘 날짜
         If Not SQLEXECUTE("INSERT INTO receive (ccode, cname, price, type, dealdate, dealtime) VALUES (@p0, @p1, @p2, 1, @p3, @p4)", _
-                          txtCcode.Text, txtCName.Text, Val(txtInprice.Text), Format(Now, "yyyy-MM-dd"), Format(Now, "hhmm")) Then
+                          txtCcode.Text, txtCName.Text, Val(txtInprice.Text), Format(Now, "yyyy-MM-dd"), Format(Now, "HHmm")) Then
             MessageBox.Show("저장에 실패했습니다")
             Exit Sub
         End If

@@ -11,6 +11,7 @@ Public Class FrmMisu
     Const COL_최종미수액 As Integer = 5
     Const COL_거래처코드 As Integer = 6
     Dim m_RowCount As Integer
+    Dim m_sPeriod As String     '조회기간 (일계표의 기간)
 
     Private Sub FrmMisu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -290,12 +291,15 @@ Public Class FrmMisu
             ' This count includes the total row. The print routines therefore stop customer lines
             ' at m_RowCount - 2 and read totals from m_RowCount - 1.
             m_RowCount = DT1.Rows.Count
+            m_sPeriod = DTdate1.Text & " ~ " & DTdate2.Text
 
             ' The notice appears only after the grid is filled, since an exception skips this
             ' call.
             Call MessageSelect()
 
         Catch ex As Exception
+            If Not g_rsTmp Is Nothing Then g_rsTmp.Close()
+            If Not g_cmdSQL Is Nothing Then g_cmdSQL.Close()
             MessageBox.Show(ex.Message)
         Finally
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -555,6 +559,7 @@ Public Class FrmMisu
             If iRc = 1 Then MessageBox.Show("No Paper") : Return Else If iRc = 2 Then MessageBox.Show("Ack Timerout") : Return Else If iRc = 3 Then MessageBox.Show("Response TimeOut")
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -628,9 +633,13 @@ Public Class FrmMisu
             ElseIf iRc = 1018 Then 'Over Heat 종료코드
                 PrinterControl.PrinterClose()
                 MessageBox.Show("!!ERROR!! !!Overhead Printer!!")
+            Else
+                PrinterControl.PrinterClose()
             End If
 
         Catch ex As Exception
+            PrinterControl.PrinterClose()
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -690,6 +699,7 @@ Public Class FrmMisu
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             ' An Exit Sub after a failed Open still runs this Finally block, so these calls also
             ' happen when the printer did not open.
@@ -803,9 +813,8 @@ Public Class FrmMisu
             print.PrnDef_TextPacketAddString("================================" & vbCrLf)
 
 
-            ' The period printed is the pickers' current text, which may differ from the range of
-            ' the last search, while the totals come from that search.
-            print.PrnDef_TextPacketAddString("기  간 : " & DTdate1.Text & " ~ " & DTdate2.Text & vbCrLf)
+            ' The period printed is the range of the last search, which the totals come from.
+            print.PrnDef_TextPacketAddString("기  간 : " & m_sPeriod & vbCrLf)
             print.PrnDef_TextPacketAddString("처리자 : " & g_sUsernm & vbCrLf)
             print.PrnDef_TextPacketAddString("================================" & vbCrLf)
 
@@ -832,6 +841,7 @@ Public Class FrmMisu
             If iRc = 1 Then MessageBox.Show("No Paper") : Return Else If iRc = 2 Then MessageBox.Show("Ack Timerout") : Return Else If iRc = 3 Then MessageBox.Show("Response TimeOut")
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -865,8 +875,8 @@ Public Class FrmMisu
             PrinterControl.PrinterSetBold(2000 + lb_Bold)
 
             PrinterControl.PrinterPrint("==========================================" & vbCrLf)
-            ' The period here likewise comes from the pickers, not from the last search.
-            PrinterControl.PrinterPrint("기  간 : " & DTdate1.Text & " ~ " & DTdate2.Text & vbCrLf)
+            ' The period here likewise comes from the last search.
+            PrinterControl.PrinterPrint("기  간 : " & m_sPeriod & vbCrLf)
             PrinterControl.PrinterPrint("처리자 : " & g_sUsernm & vbCrLf)
 
             PrinterControl.PrinterSetFontSize(2000, 2000)
@@ -899,9 +909,13 @@ Public Class FrmMisu
             ElseIf iRc = 1018 Then 'Over Heat 종료코드
                 PrinterControl.PrinterClose()
                 MessageBox.Show("!!ERROR!! !!Overhead Printer!!")
+            Else
+                PrinterControl.PrinterClose()
             End If
 
         Catch ex As Exception
+            PrinterControl.PrinterClose()
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -938,7 +952,7 @@ Public Class FrmMisu
             Prt.PrintText("일 계 표" & vbCrLf, &H3A)
             Prt.PrintText(" " & vbCrLf, lb_Bold)
             Prt.PrintText("================================" & vbCrLf, lb_Bold)
-            Prt.PrintText("기  간 : " & DTdate1.Text & " ~ " & DTdate2.Text & vbCrLf, lb_Bold)
+            Prt.PrintText("기  간 : " & m_sPeriod & vbCrLf, lb_Bold)
             Prt.PrintText("처리자 : " & g_sUsernm & vbCrLf, lb_Bold)
             Prt.PrintText("================================" & vbCrLf, lb_Bold)
 
@@ -958,6 +972,7 @@ Public Class FrmMisu
             Next
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             ' As in PrintMisu_Bip1300, this also runs after the Open failure exit.
             Prt.WaitUntilPrintEnd()

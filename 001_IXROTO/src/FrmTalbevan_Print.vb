@@ -269,7 +269,9 @@ Public Class FrmTalbevan_Print
             AddLog("=======================")
 
         Catch ex As Exception
-
+            If Not rs Is Nothing Then rs.Close()
+            If Not cn Is Nothing Then cn.Close()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -366,8 +368,8 @@ Public Class FrmTalbevan_Print
                 MessageBox.Show("로드할 데이터가 존재 하지 않습니다.")
                 Exit Sub
             End If
-            ' The printer is opened before any text is sent. Prt_Close is called only after the
-            ' last line.
+            ' The printer is opened before any text is sent. Prt_Close is called after the last
+            ' line, or on an error.
             cPrinter.Prt_Open()
             MessageBox.Show("인쇄시작")
             ' The title and section headings use the non-Normal text styles. The body lines use
@@ -458,7 +460,7 @@ Public Class FrmTalbevan_Print
                         cPrinter.Prt_PrintText(s1 & "          " & Format(iQty, "#,##0.###").PadLeft(10).Substring(0, 10) & vbCrLf, TextStyle.Normal)
                         cPrinter.Prt_PrintText(sBcode & "   " & Format(iLsQty, "").PadLeft(5) & " " & Format(dCurnAmt, "#,##0.###").PadLeft(15) & vbCrLf, TextStyle.Normal)
                     Else
-                        cPrinter.Prt_PrintText(s1 & "  " & Format(iQty, "#,##0.###").PadLeft(15).Substring(0, 10) & vbCrLf, TextStyle.Normal)
+                        cPrinter.Prt_PrintText(s1 & "  " & Format(iQty, "#,##0.###").PadLeft(10).Substring(0, 10) & vbCrLf, TextStyle.Normal)
                         cPrinter.Prt_PrintText(sBcode & " " & Format(dCurnAmt, "#,##0.###").PadLeft(13) & vbCrLf, TextStyle.Normal)
 
                     End If
@@ -522,7 +524,11 @@ Public Class FrmTalbevan_Print
             Close_Pre()
 
         Catch ex As Exception
-
+            ' The query and the printer are closed as after the last line.
+            If Not rs Is Nothing Then rs.Close()
+            If Not cn Is Nothing Then cn.Close()
+            cPrinter.Prt_Close()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

@@ -185,11 +185,8 @@ Public Class FrmTradeInfo
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
-        If MessageBox.Show("정말로 삭제하시겠습니까", "삭제", _
-            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
-            MessageBox.Show("삭제되었습니다")
-            Call TradeSearch_del(Trim(txtScode.Text))
-        End If
+        ' TradeSearch_del asks before it deletes and says how the delete went.
+        Call TradeSearch_del(Trim(txtScode.Text))
         pnlTrade.Visible = False
     End Sub
 
@@ -210,9 +207,13 @@ Public Class FrmTradeInfo
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim CurrentRow As Long
         Dim sTradeCode As String
-        CurrentRow = DGTradeSearch.CurrentCell.RowNumber
-        sTradeCode = Me.DGTradeSearch.Item(CurrentRow, 0).ToString()
-        TradeSearch_del(sTradeCode)
+        Try
+            CurrentRow = DGTradeSearch.CurrentCell.RowNumber
+            sTradeCode = Me.DGTradeSearch.Item(CurrentRow, 0).ToString()
+            TradeSearch_del(sTradeCode)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub TradeSearch_del(ByVal code As String)
@@ -232,11 +233,8 @@ Public Class FrmTradeInfo
     End Sub
 
     Private Sub btnOdel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOdel.Click
-        If MessageBox.Show("정말로 삭제하시겠습니까", "삭제", _
-            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
-            MessageBox.Show("삭제되었습니다")
-            Call TradeSearch_del(Trim(txtOcode.Text))
-        End If
+        ' TradeSearch_del asks before it deletes and says how the delete went.
+        Call TradeSearch_del(Trim(txtOcode.Text))
         pnlOrder.Visible = False
     End Sub
 

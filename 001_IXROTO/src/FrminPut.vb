@@ -115,7 +115,7 @@ Public Class FrmInput
                 MyArray = result.Split(Chr(13))
                 Dim i As Integer
                 For i = 0 To MyArray.Length - 1
-                    cbStorage.Items.Add(Replace(MyArray(i), vbTab, ""))
+                    cbStorage.Items.Add(Replace(MyArray(i), vbTab, " "))
                 Next
             Else
                 MessageBox.Show("통신 상태가 좋지 못합니다.")
@@ -148,7 +148,8 @@ Public Class FrmInput
                 End If
                 txtPCode.Text = DGProduct.Item(0, 0).ToString
                 txtPName.Text = DGProduct.Item(0, 1).ToString
-                cbPrice.Items.Add(DGProduct.Item(0, 4))
+                txtPNorm.Text = DGProduct.Item(0, 2).ToString
+                cbPrice.Items.Add(DGProduct.Item(0, m_iPricenm))
                 cbPrice.SelectedIndex = 0
                 Load_MultiPrice()
                 btnSave.Focus()
@@ -171,6 +172,11 @@ Public Class FrmInput
                 MessageBox.Show("상품를 입력해 주십시요")
                 Exit Sub
             End If
+            ' The receipt reads the quantity (blank counts as 1) and the price as numbers.
+            If (txtQty.Text <> "" And Not IsNumeric(txtQty.Text)) Or Not IsNumeric(cbPrice.SelectedItem) Then
+                MessageBox.Show("수량과 단가를 확인해 주십시요")
+                Exit Sub
+            End If
             ' The column positions written here (0 customer name, 1 product, 2 spec, 3 qty, 4
             ' price, 5 and 6 date or storage, 7 customer code, 8 product code) are read back by
             ' index in btnTrans_Click and btnPrint_Click.
@@ -186,9 +192,9 @@ Public Class FrmInput
                 dr.Item(5) = m_picker1.Value.ToShortDateString
                 dr.Item(6) = m_picker2.Value.ToShortDateString
             Else
-                ' Outside order mode, column 5 holds the storage list position plus one, not a
-                ' code. This relies on the server returning the rows in the same order each time.
-                dr.Item(5) = cbStorage.SelectedIndex + 1
+                ' Outside order mode, column 5 holds the storage code that Load_Storage put before
+                ' the name in the chosen entry ("5 차량" gives 5).
+                dr.Item(5) = Val(Split(cbStorage.Text, " ")(0))
                 dr.Item(6) = ""
             End If
 
@@ -424,6 +430,7 @@ Public Class FrmInput
         txtPCode.Text = DGProduct.Item(CInt(ir), 0).ToString
         txtPName.Text = DGProduct.Item(CInt(ir), 1).ToString
         txtPNorm.Text = DGProduct.Item(CInt(ir), 2).ToString
+        cbPrice.Items.Clear()
         cbPrice.Items.Add(DGProduct.Item(CInt(ir), m_iPricenm))
         Load_MultiPrice()
         pnlProduct.Visible = False

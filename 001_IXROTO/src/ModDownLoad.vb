@@ -42,6 +42,9 @@ Module ModDownLoad
 			Loop
 			
 		Catch exp As Exception
+			If Not objFile Is Nothing Then objFile.Close()
+			If Not objStream Is Nothing Then objStream.Close()
+			If Not objResponse Is Nothing Then objResponse.Close()
 			Windows.Forms.MessageBox.Show("인터넷 연결을 확인 후 재시도 하세요.", "인터넷 연결오류")
 			g_bInternet = False
 		End Try

@@ -70,10 +70,10 @@ Conn:   ' 연결 확인
 
         ' 연결
         Try
-            ' The device path is looked up only on the connect that opens the link, and is kept
-            ' for later calls.
-            If m_Rapi.Connected = False Then
-                m_Rapi.Connect()
+            ' The device path is looked up on each call until one finds it, also while the link
+            ' stays open after a failed lookup, and is kept for later calls.
+            If m_Rapi.Connected = False Or m_DevicePath = "" Then
+                If m_Rapi.Connected = False Then m_Rapi.Connect()
 
                 ' 경로가 없으면.
                 If m_DevicePath = "" Then

@@ -225,10 +225,11 @@ Module modMain
 
                     '5개백업데이터
                     If System.IO.Directory.GetFiles(APP_Path & "\MJbackup").Length > 4 Then
-                        ' Once the folder holds five or more files, one of them (the fifth entry
-                        ' GetFiles returns) is deleted before the copy. Only one file is removed
-                        ' per call, and every file in the folder counts toward the five.
-                        System.IO.File.Delete(System.IO.Directory.GetFiles(APP_Path & "\MJbackup")(4))
+                        ' Once the folder holds five or more files, the oldest of them (the first
+                        ' by name, whose time stamp sorts by age) is deleted before the copy. Only
+                        ' one file is removed per call, and every file in the folder counts toward
+                        ' the five.
+                        System.IO.File.Delete(System.IO.Directory.GetFiles(APP_Path & "\MJbackup").Min())
                     End If
                     ' The file name has one-second resolution. A second backup within the same
                     ' second finds the target already present, File.Copy throws, and the error
@@ -795,7 +796,7 @@ Module modMain
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
                 ' Maximum equals the last index the loop uses, so Value = i reaches Maximum on the
                 ' last row.
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 ' The reply is split on line breaks and the last piece is skipped. The PC is
@@ -870,7 +871,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -935,7 +936,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -998,9 +999,10 @@ Module modMain
         Try
             Insert_Udate = False
 
-            ' A full copy inserts the row with code '1'. Any other mode updates that row, so it
+            ' A full copy replaces the row with code '1'. Any other mode updates that row, so it
             ' must already exist there. The date is stored as text in yyyy-MM-dd form.
             If chkalldate = "1" Then
+                SQLEXECUTE("DELETE FROM udate WHERE code = '1'")
                 SQLText = ""
                 SQLText = SQLText & "INSERT INTO udate (code, sdate) "
                 SQLText = SQLText & " VALUES ('1', '" & Format(Now, "yyyy-MM-dd") & "' "
@@ -1119,7 +1121,7 @@ Module modMain
                 SQLEXECUTE(SQLText)
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
 
                 FrmLogin.ProgressBar1.Visible = True
 
@@ -1345,7 +1347,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -1492,7 +1494,7 @@ Module modMain
                 End If
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -1577,7 +1579,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -1646,7 +1648,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -1715,7 +1717,7 @@ Module modMain
                 NewArr = Nothing
 
                 strArr = tmp.Substring(1, tmp.Length - 1).Split(New String() {vbCrLf}, StringSplitOptions.None)
-                FrmLogin.ProgressBar1.Maximum = strArr.Length - 2
+                FrmLogin.ProgressBar1.Maximum = Math.Max(strArr.Length - 2, 0)
                 FrmLogin.ProgressBar1.Visible = True
 
                 For i As Integer = 0 To strArr.Length - 2
@@ -1809,6 +1811,8 @@ Module modMain
                 mSqlConn.Close()
             End If
         Catch ex As Exception
+            If mSqlReader IsNot Nothing Then mSqlReader.Close()
+            If mSqlConn IsNot Nothing Then mSqlConn.Close()
             MessageBox.Show(ex.Message)
         End Try
 
@@ -1925,6 +1929,8 @@ Module modMain
     Public Function ColWithIni(ByVal sFileName As String, ByVal sColName As String, ByVal iDefaultWith As Integer) As Integer
         Dim strLine As String
         Try
+            ' A file with no line for the column keeps the default width.
+            ColWithIni = iDefaultWith
 
             Dim sFile As String = APP_Path & "\FormIni\" & sFileName
             If Not System.IO.File.Exists(sFile) Then

@@ -18,7 +18,7 @@ Public Class EntryTests
         SQLEXECUTE("INSERT INTO customer (code, compname, ceoname, addr1, addr2, telno1, compsn, part) VALUES ('ME', '우리식품', '박사장', '서울시', '2층', '02-000-0000', '111-22-33333', 9)")
         SQLEXECUTE("INSERT INTO product_m (code, bcode, name, norm, buyprice, saleprice, taxmode) VALUES ('P1', '8801234567893', '라면', '120g', 700, 10000, 1), ('P2', '8809999999999', '생수', '2L', 400, 600, 0)")
         SQLEXECUTE("INSERT INTO product_d (pcode, ccode, price, part) VALUES ('P1', 'C1', 950, 1)")
-        SQLEXECUTE("INSERT INTO storehouse (code, name) VALUES (1, '본창고'), (2, '차량')")
+        SQLEXECUTE("INSERT INTO storehouse (code, name) VALUES (1, '본창고'), (5, '차량')")
         g_sUsernm = "김영업"
         SetOptionValue("KeyNumView", "False")
         Option_Check()
@@ -94,7 +94,7 @@ Public Class EntryTests
         m_Entry.cbStorage.SelectedIndex = 1
         SaveLine("동해", "라면", "10")
         Assert.Equal(7000.0, Scalar("SELECT total FROM buy"))
-        Assert.Equal(2L, Scalar("SELECT scode FROM buy"))
+        Assert.Equal(5L, Scalar("SELECT scode FROM buy"))
     End Sub
 
     <Fact>
@@ -256,6 +256,16 @@ Public Class EntryTests
         Assert.Contains("고등어/1마리", printed)
         Assert.Matches("합계: +14,500", printed)
         Assert.False(preview.Visible)
+        ' With the price shown and the quantity hidden, each line keeps its unit price.
+        SetOptionValue("PrintQutNot", "True")
+        Option_Check()
+        IO.File.WriteAllText(m_Printed, "")
+        Click(preview.btnPrints)
+        Assert.Matches("라면/120g +950", IO.File.ReadAllText(m_Printed))
+        ' Without the supplier's own row nothing prints, and the receipt says why.
+        SQLEXECUTE("DELETE FROM customer WHERE part = 9")
+        Click(preview.btnPrints)
+        Assert.Equal(5, catcher.Messages.Count)
         preview.Dispose()
     End Sub
 

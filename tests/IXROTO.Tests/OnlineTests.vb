@@ -63,7 +63,7 @@ Public Class OnlineTests
         catcher.Answer = DialogResult.Yes
         Click(trade.btnDel)
         Assert.Equal("0", pc.Scalar("SELECT COUNT(*) FROM buy"))
-        Assert.Equal({"정말로 삭제하시겠습니까", "삭제되었습니다", "정말로 삭제하시겠습니까", "삭제 되었습니다"}, catcher.Messages)
+        Assert.Equal({"정말로 삭제하시겠습니까", "삭제 되었습니다"}, catcher.Messages)
 
         trade.cboWhere.SelectedIndex = 3
         trade.txtCName.Text = ""
@@ -79,6 +79,9 @@ Public Class OnlineTests
     Public Sub TradeInfoDeletesTheRowPickedAfterASecondSearch()
         Dim trade As FrmTradeInfo = g_Tradeinfo
         trade.Show()
+        ' 삭제 before any 조회 has no row to read: it says so.
+        Click(trade.btnDelete)
+        Assert.Single(catcher.Messages)
         trade.cboWhere.SelectedIndex = 3
         Click(trade.btnSearch)
         Click(trade.btnSearch)
@@ -105,6 +108,7 @@ Public Class OnlineTests
         Assert.Equal({"라면", "생수"}, Cells(trade.DGOrder, 0))
         catcher.Answer = DialogResult.Yes
         Click(trade.btnOdel)
+        Assert.Equal({"정말로 삭제하시겠습니까", "삭제 되었습니다"}, catcher.Messages)
         Assert.Equal("0", pc.Scalar("SELECT COUNT(*) FROM ordbook_m WHERE ordno = 1"))
         Assert.Equal("0", pc.Scalar("SELECT COUNT(*) FROM ordbook_d WHERE ordno = 1"))
         Assert.False(trade.pnlOrder.Visible)
@@ -161,12 +165,16 @@ Public Class OnlineTests
     Public Sub InputSendsSalesOrdersAndPurchasesToThePc()
         Dim input As FrmInput = g_Input
         input.Show()
-        Assert.Equal({"1본창고", "2차량"}, input.cbStorage.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
+        Assert.Equal({"1 본창고", "2 차량"}, input.cbStorage.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
         input.txtCName.Text = "한빛상사"
         Click(input.btnCSearch)
         input.txtPName.Text = "라면"
         Click(input.btnPSearch)
         Assert.Equal({"1000", "1000"}, input.cbPrice.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
+        Assert.Equal("120g", input.txtPNorm.Text)
+        ' A quantity the receipt can't read as a number is not saved.
+        input.txtQty.Text = "2x"
+        Click(input.btnSave)
         input.txtQty.Text = "2"
         Click(input.btnSave)
         AddLine(input, "한빛상사", "생수", "3")
@@ -175,7 +183,7 @@ Public Class OnlineTests
         Click(input.btnDelete)
         Assert.Equal({"2", "3"}, Cells(input.DGTrade, 3))
         Click(input.btnTrans)
-        Assert.Equal({"전송되었습니다"}, catcher.Messages)
+        Assert.Equal({"수량과 단가를 확인해 주십시요", "전송되었습니다"}, catcher.Messages)
         Assert.Equal("3", pc.Scalar("SELECT COUNT(*) FROM sale WHERE ccode = 'C1' AND dealdate = '" & Today & "'"))
         Assert.Equal("1800", pc.Scalar("SELECT amount FROM sale WHERE pcode = 'P2' AND ccode = 'C1' AND dealdate = '" & Today & "'"))
 
@@ -186,10 +194,17 @@ Public Class OnlineTests
         Assert.Equal(Today, pc.Scalar("SELECT orddate FROM ordbook_m WHERE ordno = (SELECT MAX(ordno) FROM ordbook_m)"))
 
         input.cbWhere.SelectedIndex = 1
-        AddLine(input, "동해유통", "라면", "40")
+        input.txtCName.Text = "동해유통"
+        Click(input.btnCSearch)
+        input.txtPName.Text = "라면"
+        Click(input.btnPSearch)
+        ' A purchase takes the product's buy price, then the partner's last one.
+        Assert.Equal({"700", "700"}, input.cbPrice.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToArray())
+        input.txtQty.Text = "40"
+        Click(input.btnSave)
         Click(input.btnTrans)
         Assert.Equal("2", pc.Scalar("SELECT COUNT(*) FROM buy"))
-        Assert.Equal(3, catcher.Messages.Count)
+        Assert.Equal(4, catcher.Messages.Count)
     End Sub
 
     <Fact>
@@ -221,7 +236,7 @@ Public Class OnlineTests
         Assert.Equal({"Success", "Success"}, catcher.Messages.Skip(1).Take(2))
         Assert.StartsWith("출력 데이타 전송", catcher.Messages(3))
         Assert.Equal({"Close success", "Close failure"}, catcher.Messages.Skip(4))
-        Assert.Contains("[IRDA] 라면/                 2    2,000", IO.File.ReadAllLines(printed))
+        Assert.Contains("[IRDA] 라면/120g" & Space(13) & "2    2,000", IO.File.ReadAllLines(printed))
         Click(input.mnuBase)
         Assert.True(g_Info.Visible)
         Click(g_Info.mnuInput)

@@ -79,4 +79,31 @@ Public Class ReceiveTests
         Assert.StartsWith("e", modTransServer.GetTransDate("001"))
     End Sub
 
+    <Fact>
+    Public Sub TableThePcAnswersWithNoRowsIsEmptiedByAFullCopy()
+        NewDatabase()
+        SQLEXECUTE("INSERT INTO product_d (pcode, ccode, price, part) VALUES ('P1', 'C1', 950, 1)")
+        ' A PC whose answer is the success mark alone.
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim server = Threading.Tasks.Task.Run(Sub()
+                                                  Using client = listener.AcceptTcpClient(), stream = client.GetStream()
+                                                      Dim buffer(1023) As Byte
+                                                      Do While stream.Read(buffer, 0, buffer.Length) > 0
+                                                      Loop
+                                                      stream.Write(New Byte() {AscW("s"c)}, 0, 1)
+                                                  End Using
+                                              End Sub)
+        SetRegeditValue("ServerIP", "127.0.0.1")
+        SetRegeditValue("ServerPort", CType(listener.LocalEndpoint, Net.IPEndPoint).Port.ToString())
+        chkalldate = "1"
+        Using catcher As New MessageCatcher
+            Assert.True(Insert_Productd())
+            Assert.Empty(catcher.Messages)
+        End Using
+        server.Wait()
+        listener.Stop()
+        Assert.Equal(0, GetSQLCount("product_d", "1 = 1"))
+    End Sub
+
 End Class
