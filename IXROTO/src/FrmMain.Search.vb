@@ -2,13 +2,11 @@ Imports System.Data.SqlServerCe
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows 폼 디자이너에서 생성한 코드 "
     ''' <summary>
     ''' This holds the slip table name: order_m, buy or sale. It is set only when the slip type
     ''' combo changes.
     ''' </summary>
     Private m_tTbl As String
-#End Region
 
     Friend WithEvents txtBname As System.Windows.Forms.TextBox
     Friend WithEvents DGBCustomer As System.Windows.Forms.DataGrid

@@ -1,7 +1,6 @@
 Partial Public Class FrmOptions
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
 
 
     ''' <summary>
@@ -1129,7 +1128,6 @@ Partial Public Class FrmOptions
         DG1.TableStyles.Add(ts1)
 
     End Sub
-#End Region
 
 
 End Class
