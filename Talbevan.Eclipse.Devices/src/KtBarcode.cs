@@ -67,20 +67,16 @@ namespace Talbevan.Eclipse.Devices
             {
                 Arraydata[i] = (char)btArraydata[i];
             }
-            System.String retString = new System.String(Arraydata);
-            return retString;
+            return new System.String(Arraydata);
 
         }
         public int Bar_ScannerOpen()
         {
-            int result = BAR_ScannerOpen();
-            return result;
-
+            return BAR_ScannerOpen();
         }
         public int Bar_ScannerClose()
         {
-            int result = BAR_ScannerClose();
-            return result;
+            return BAR_ScannerClose();
         }
         public int Bar_GetScannerInfo(ref System.String ScannerInfo)
         {

@@ -88,19 +88,11 @@ namespace Talbevan.Eclipse.Devices
 
         public int Msr_CardOpen(int hwnd)
         {
-            int result;
-
-            result = MSR_CardOpen(hwnd);
-
-            return result;
+            return MSR_CardOpen(hwnd);
         }
         public int Msr_CardClose()
         {
-            int result;
-
-            result = MSR_CardClose();
-
-            return result;
+            return MSR_CardClose();
         }
         /// <summary>
         /// Copies i_index bytes into c_A. Each CR byte (13) becomes the pair '\n','\r', which takes
@@ -133,30 +125,27 @@ namespace Talbevan.Eclipse.Devices
 
         public int Msr_ReadTrack12Data(ref System.String track1, ref System.String track2)
         {
-            // 79 track characters plus 10 spare slots for CR expansion.
+            // Each track buffer has 10 spare slots for CR expansion.
             char[] temp1 = new char[MAX_TRACK1_DATA_LEN + 10];
-            // 50 slots give track 2's 40 characters 10 spare.
-            char[] temp2 = new char[50];
+            char[] temp2 = new char[MAX_TRACK2_DATA_LEN + 10];
             byte[] bytetemp;
             int result;
             result = MSR_ReadTrack12Data(temp1, temp2);
             if (result != 0) return result;
-            UnicodeEncoding convertData1 = new UnicodeEncoding();
-            int nDataSize1;
-            // Only the first 79 chars are unpacked. In UTF-16 they give 158 bytes, and
-            // Msr_ByteToChar reads the first 79 of those.
-            nDataSize1 = convertData1.GetByteCount(temp1, 0, 79);
-            bytetemp = new byte[nDataSize1];
-            convertData1.GetBytes(temp1, 0, 79, bytetemp, 0);
-            // The output is written back into temp1 over the chars just encoded. This works
-            // because encoding finished before the copy starts.
-            Msr_ByteToChar(bytetemp, temp1, 79);
             UnicodeEncoding convertData = new UnicodeEncoding();
             int nDataSize;
-            nDataSize = convertData.GetByteCount(temp2, 0, 40);
+            // Only the first 79 chars are unpacked. In UTF-16 they give 158 bytes, and
+            // Msr_ByteToChar reads the first 79 of those.
+            nDataSize = convertData.GetByteCount(temp1, 0, MAX_TRACK1_DATA_LEN);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp2, 0, 40, bytetemp, 0);
-            Msr_ByteToChar(bytetemp, temp2, 40);
+            convertData.GetBytes(temp1, 0, MAX_TRACK1_DATA_LEN, bytetemp, 0);
+            // The output is written back into temp1 over the chars just encoded. This works
+            // because encoding finished before the copy starts.
+            Msr_ByteToChar(bytetemp, temp1, MAX_TRACK1_DATA_LEN);
+            nDataSize = convertData.GetByteCount(temp2, 0, MAX_TRACK2_DATA_LEN);
+            bytetemp = new byte[nDataSize];
+            convertData.GetBytes(temp2, 0, MAX_TRACK2_DATA_LEN, bytetemp, 0);
+            Msr_ByteToChar(bytetemp, temp2, MAX_TRACK2_DATA_LEN);
             track1 = new System.String(temp1);
             track2 = new System.String(temp2);
             return result;
@@ -165,12 +154,11 @@ namespace Talbevan.Eclipse.Devices
 
         public int Msr_ReadTrack23Data(ref System.String track2, ref System.String track3)
         {
-            char[] temp2 = new char[50];
-            // 107 track-3 characters plus 10 spare slots.
-            char[] temp4 = new char[MAX_TRACK3_DATA_LEN + 10];
+            char[] temp2 = new char[MAX_TRACK2_DATA_LEN + 10];
+            char[] temp3 = new char[MAX_TRACK3_DATA_LEN + 10];
             byte[] bytetemp;
             int result;
-            result = MSR_ReadTrack23Data(temp2, temp4);
+            result = MSR_ReadTrack23Data(temp2, temp3);
             if (result != 0) return result;
             UnicodeEncoding convertData = new UnicodeEncoding();
             int nDataSize;
@@ -178,13 +166,12 @@ namespace Talbevan.Eclipse.Devices
             bytetemp = new byte[nDataSize];
             convertData.GetBytes(temp2, 0, MAX_TRACK2_DATA_LEN, bytetemp, 0);
             Msr_ByteToChar(bytetemp, temp2, MAX_TRACK2_DATA_LEN);
-            convertData = new UnicodeEncoding();
-            nDataSize = convertData.GetByteCount(temp4, 0, MAX_TRACK3_DATA_LEN);
+            nDataSize = convertData.GetByteCount(temp3, 0, MAX_TRACK3_DATA_LEN);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp4, 0, MAX_TRACK3_DATA_LEN, bytetemp, 0);
-            Msr_ByteToChar(bytetemp, temp4, MAX_TRACK3_DATA_LEN);
+            convertData.GetBytes(temp3, 0, MAX_TRACK3_DATA_LEN, bytetemp, 0);
+            Msr_ByteToChar(bytetemp, temp3, MAX_TRACK3_DATA_LEN);
             track2 = new System.String(temp2);
-            track3 = new System.String(temp4);
+            track3 = new System.String(temp3);
 
             return result;
 
@@ -198,12 +185,12 @@ namespace Talbevan.Eclipse.Devices
             int result;
             result = MSR_ReadTrack1Data(temp1);
             if (result != 0) return result;
-            UnicodeEncoding convertData1 = new UnicodeEncoding();
-            int nDataSize1;
-            nDataSize1 = convertData1.GetByteCount(temp1, 0, 79);
-            bytetemp = new byte[nDataSize1];
-            convertData1.GetBytes(temp1, 0, 79, bytetemp, 0);
-            Msr_ByteToChar(bytetemp, temp1, 79);
+            UnicodeEncoding convertData = new UnicodeEncoding();
+            int nDataSize;
+            nDataSize = convertData.GetByteCount(temp1, 0, MAX_TRACK1_DATA_LEN);
+            bytetemp = new byte[nDataSize];
+            convertData.GetBytes(temp1, 0, MAX_TRACK1_DATA_LEN, bytetemp, 0);
+            Msr_ByteToChar(bytetemp, temp1, MAX_TRACK1_DATA_LEN);
             track1 = new System.String(temp1);
 
             return result;
@@ -212,7 +199,7 @@ namespace Talbevan.Eclipse.Devices
 
         public int Msr_ReadTrack2Data(ref System.String track2)
         {
-            char[] temp2 = new char[50];
+            char[] temp2 = new char[MAX_TRACK2_DATA_LEN + 10];
             byte[] bytetemp;
             int result;
             result = MSR_ReadTrack2Data(temp2);
@@ -231,9 +218,7 @@ namespace Talbevan.Eclipse.Devices
 
         public int Msr_ReadTrack3Data(ref System.String track3)
         {
-
-            // 117 = MAX_TRACK3_DATA_LEN + 10 spare slots for CR expansion.
-            char[] temp3 = new char[117];
+            char[] temp3 = new char[MAX_TRACK3_DATA_LEN + 10];
             byte[] bytetemp;
             int result;
             result = MSR_ReadTrack3Data(temp3);
@@ -256,14 +241,13 @@ namespace Talbevan.Eclipse.Devices
             byte[] bytetemp;
             // Track 2 goes to readData and track 3 to trackOther. The card number, year and month
             // buffers are fixed sizes of 20, 3 and 3.
-            char[] temp2 = new char[50];
-            char[] temp3 = new char[117];
-            char[] temp4 = new char[20];
-            char[] temp5 = new char[3];
-            char[] temp6 = new char[3];
-            // The driver parameter order is readData, cardNum, cardYY, cardMM, trackOther, so
-            // temp6 (year) comes before temp5 (month) here.
-            result = MSR_ReadTrackData(temp2, temp4, temp6, temp5, temp3);
+            char[] temp2 = new char[MAX_TRACK2_DATA_LEN + 10];
+            char[] temp3 = new char[MAX_TRACK3_DATA_LEN + 10];
+            char[] tempNum = new char[20];
+            char[] tempMM = new char[3];
+            char[] tempYY = new char[3];
+            // The driver parameter order is readData, cardNum, cardYY, cardMM, trackOther.
+            result = MSR_ReadTrackData(temp2, tempNum, tempYY, tempMM, temp3);
             if (result != 0) return result;
             UnicodeEncoding convertData = new UnicodeEncoding();
             int nDataSize;
@@ -273,46 +257,40 @@ namespace Talbevan.Eclipse.Devices
             Msr_ByteToChar(bytetemp, temp2, MAX_TRACK2_DATA_LEN);
             readData = new System.String(temp2);
 
-            convertData = new UnicodeEncoding();
             nDataSize = convertData.GetByteCount(temp3, 0, MAX_TRACK3_DATA_LEN);
             bytetemp = new byte[nDataSize];
             convertData.GetBytes(temp3, 0, MAX_TRACK3_DATA_LEN, bytetemp, 0);
             Msr_ByteToChar(bytetemp, temp3, MAX_TRACK3_DATA_LEN);
             trackOther = new System.String(temp3);
 
-
-            convertData = new UnicodeEncoding();
-
-            nDataSize = convertData.GetByteCount(temp4, 0, temp4.Length);
+            nDataSize = convertData.GetByteCount(tempNum, 0, tempNum.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp4, 0, temp4.Length, bytetemp, 0);
+            convertData.GetBytes(tempNum, 0, tempNum.Length, bytetemp, 0);
             // The card fields contain no CR handling and are unpacked byte-for-byte like
             // ArraytoString. The whole buffer length is used, not a track maximum.
-            for (i = 0; i < temp4.Length; i++)
+            for (i = 0; i < tempNum.Length; i++)
             {
-                temp4[i] = (char)bytetemp[i];
+                tempNum[i] = (char)bytetemp[i];
             }
-            cardNum = new System.String(temp4);
+            cardNum = new System.String(tempNum);
 
-            convertData = new UnicodeEncoding();
-            nDataSize = convertData.GetByteCount(temp6, 0, temp6.Length);
+            nDataSize = convertData.GetByteCount(tempYY, 0, tempYY.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp6, 0, temp6.Length, bytetemp, 0);
-            for (i = 0; i < temp6.Length; i++)
+            convertData.GetBytes(tempYY, 0, tempYY.Length, bytetemp, 0);
+            for (i = 0; i < tempYY.Length; i++)
             {
-                temp6[i] = (char)bytetemp[i];
+                tempYY[i] = (char)bytetemp[i];
             }
-            cardYY = new System.String(temp6);
+            cardYY = new System.String(tempYY);
 
-            convertData = new UnicodeEncoding();
-            nDataSize = convertData.GetByteCount(temp5, 0, temp5.Length);
+            nDataSize = convertData.GetByteCount(tempMM, 0, tempMM.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp5, 0, temp5.Length, bytetemp, 0);
-            for (i = 0; i < temp5.Length; i++)
+            convertData.GetBytes(tempMM, 0, tempMM.Length, bytetemp, 0);
+            for (i = 0; i < tempMM.Length; i++)
             {
-                temp5[i] = (char)bytetemp[i];
+                tempMM[i] = (char)bytetemp[i];
             }
-            cardMM = new System.String(temp5);
+            cardMM = new System.String(tempMM);
 
             return result;
         }
@@ -324,14 +302,14 @@ namespace Talbevan.Eclipse.Devices
             int i;
             byte[] bytetemp;
             char[] temp1 = new char[MAX_TRACK1_DATA_LEN + 10];
-            char[] temp2 = new char[50];
-            char[] temp4 = new char[20];
-            char[] temp5 = new char[3];
-            char[] temp6 = new char[3];
+            char[] temp2 = new char[MAX_TRACK2_DATA_LEN + 10];
+            char[] tempNum = new char[20];
+            char[] tempMM = new char[3];
+            char[] tempYY = new char[3];
             // The driver parameter order is track1, track2, year, month, number. The buffers are
             // passed in that order even though the ref parameters of this method are ordered
             // differently.
-            result = MSR_ReadTrackDataOEM12(temp1, temp2, temp6, temp5, temp4);
+            result = MSR_ReadTrackDataOEM12(temp1, temp2, tempYY, tempMM, tempNum);
             if (result != 0) return result;
             UnicodeEncoding convertData = new UnicodeEncoding();
             int nDataSize;
@@ -341,43 +319,38 @@ namespace Talbevan.Eclipse.Devices
             Msr_ByteToChar(bytetemp, temp1, MAX_TRACK1_DATA_LEN);
             track1 = new System.String(temp1);
 
-            convertData = new UnicodeEncoding();
             nDataSize = convertData.GetByteCount(temp2, 0, MAX_TRACK2_DATA_LEN);
             bytetemp = new byte[nDataSize];
             convertData.GetBytes(temp2, 0, MAX_TRACK2_DATA_LEN, bytetemp, 0);
             Msr_ByteToChar(bytetemp, temp2, MAX_TRACK2_DATA_LEN);
             track2 = new System.String(temp2);
 
-            convertData = new UnicodeEncoding();
-
-            nDataSize = convertData.GetByteCount(temp4, 0, temp4.Length);
+            nDataSize = convertData.GetByteCount(tempNum, 0, tempNum.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp4, 0, temp4.Length, bytetemp, 0);
-            for (i = 0; i < temp4.Length; i++)
+            convertData.GetBytes(tempNum, 0, tempNum.Length, bytetemp, 0);
+            for (i = 0; i < tempNum.Length; i++)
             {
-                temp4[i] = (char)bytetemp[i];
+                tempNum[i] = (char)bytetemp[i];
             }
-            cardNum = new System.String(temp4);
+            cardNum = new System.String(tempNum);
 
-            convertData = new UnicodeEncoding();
-            nDataSize = convertData.GetByteCount(temp6, 0, temp6.Length);
+            nDataSize = convertData.GetByteCount(tempYY, 0, tempYY.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp6, 0, temp6.Length, bytetemp, 0);
-            for (i = 0; i < temp6.Length; i++)
+            convertData.GetBytes(tempYY, 0, tempYY.Length, bytetemp, 0);
+            for (i = 0; i < tempYY.Length; i++)
             {
-                temp6[i] = (char)bytetemp[i];
+                tempYY[i] = (char)bytetemp[i];
             }
-            cardYY = new System.String(temp6);
+            cardYY = new System.String(tempYY);
 
-            convertData = new UnicodeEncoding();
-            nDataSize = convertData.GetByteCount(temp5, 0, temp5.Length);
+            nDataSize = convertData.GetByteCount(tempMM, 0, tempMM.Length);
             bytetemp = new byte[nDataSize];
-            convertData.GetBytes(temp5, 0, temp5.Length, bytetemp, 0);
-            for (i = 0; i < temp5.Length; i++)
+            convertData.GetBytes(tempMM, 0, tempMM.Length, bytetemp, 0);
+            for (i = 0; i < tempMM.Length; i++)
             {
-                temp5[i] = (char)bytetemp[i];
+                tempMM[i] = (char)bytetemp[i];
             }
-            cardMM = new System.String(temp5);
+            cardMM = new System.String(tempMM);
 
             return result;
 

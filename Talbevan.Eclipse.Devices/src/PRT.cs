@@ -170,31 +170,21 @@ namespace Talbevan.Eclipse.Devices
 
         public int Prt_Close()
         {
-            int iResult;
-            iResult = PRT_Close();
-            return iResult;
+            return PRT_Close();
         }
         public int Prt_Open()
         {
-            int iResult;
-
-            iResult = PRT_Open();
-            return iResult;
-
+            return PRT_Open();
         }
 
         public int Prt_PortOpen()
         {
-            int iResult;
-            iResult = PRT_PortOpen();
-            return iResult;
+            return PRT_PortOpen();
         }
 
         public int Prt_PortRelease()
         {
-            int iResult;
-            iResult = PRT_PortRelease();
-            return iResult;
+            return PRT_PortRelease();
         }
 
         public int Prt_PrintBarcode(string barData, int height, int width, BarcodeStyle barcodeSystem, BarcodeHRIStyle codeHRI)
@@ -203,61 +193,51 @@ namespace Talbevan.Eclipse.Devices
             // the data.
             barData = barData + '\0';
             char[] sTemp = barData.ToCharArray();
-            int iResult = Printer.PRT_PrintBarcode(sTemp, height, width, (int)barcodeSystem, (int)codeHRI);
-            return (iResult);
+            return PRT_PrintBarcode(sTemp, height, width, (int)barcodeSystem, (int)codeHRI);
         }
 
         public int Prt_PrintBitmap(string prtFile)
-        {      
-            int Result = PRT_PrintBitmap(prtFile);
-            return Result;
+        {
+            return PRT_PrintBitmap(prtFile);
         }
 
         public int Prt_PrinterInit()
         {
-            int Result = PRT_PrinterInit();
-            return Result;
+            return PRT_PrinterInit();
         }
 
         public int Prt_LineFeed(int n)
         {
-            int Result = PRT_LineFeed(n);
-            return Result;
+            return PRT_LineFeed(n);
         }
 
         public int Prt_LineFeedByLine(int line)
         {
-            int Result = PRT_LineFeedByLine(line);
-            return Result;
+            return PRT_LineFeedByLine(line);
         }
 
         public int Prt_PrintText(string textOut, TextStyle option)
         {
-            int Result;
             // Same terminator rule as the barcode data. A null textOut concatenates as an empty
             // string and prints nothing.
             textOut = textOut + '\0';
             char[] Temp = textOut.ToCharArray();
-            Result = PRT_PrintText(Temp, (int)option);
-            return Result;
+            return PRT_PrintText(Temp, (int)option);
         }
 
         public int Prt_SetDensity(int density)
         {
-            int Result = PRT_SetDensity(density);
-            return Result;
+            return PRT_SetDensity(density);
         }
 
         public int Prt_SetLineSpacing(int lineSpace)
         {
-            int Result = PRT_SetLineSpacing(lineSpace);
-            return Result;
+            return PRT_SetLineSpacing(lineSpace);
         }
 
         public int Prt_TestPrint()
         {
-            int Result = PRT_TestPrint();
-            return Result;
+            return PRT_TestPrint();
         }
 
         public int Prt_CheckStatus( ref PRT_STATUS status)
@@ -280,8 +260,7 @@ namespace Talbevan.Eclipse.Devices
 
         public int Prt_BackFeed(int n)
         {
-            int Result = PRT_BackFeed(n);
-            return Result;
+            return PRT_BackFeed(n);
         }
 
         public int Prt_CheckPaper(ref bool blPaper)
@@ -290,7 +269,7 @@ namespace Talbevan.Eclipse.Devices
             // unchanged.
             int paper = -1;
             int iResult;
-            iResult = Printer.PRT_CheckPaper(ref paper);
+            iResult = PRT_CheckPaper(ref paper);
 
             if (paper == 1)
                 blPaper = true;

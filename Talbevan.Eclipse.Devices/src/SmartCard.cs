@@ -94,9 +94,7 @@ namespace Talbevan.Eclipse.Devices
 
         public int Smt_DeActivateIFD(SmartCardControl IFD_Control)
         {
-            int result;
-            result = DeActivateIFD((byte)IFD_Control);
-            return result;
+            return DeActivateIFD((byte)IFD_Control);
         }
         /// <summary>
         /// ATR must already be allocated by the caller. ATRByte returns the number of ATR bytes the
@@ -104,9 +102,7 @@ namespace Talbevan.Eclipse.Devices
         /// </summary>
         public int Smt_ActivateIFD(SmartCardControl IFD, byte[] ATR, ref int ATRByte)
         {
-            int result;
-            result = ActivateIFD((byte)IFD, ATR, ref ATRByte);
-            return result;
+            return ActivateIFD((byte)IFD, ATR, ref ATRByte);
         }
 
         /// <summary>
@@ -115,24 +111,17 @@ namespace Talbevan.Eclipse.Devices
         /// </summary>
         public int Smt_TransmitAPDU(byte[] APDU, SmartCardControl ICC_Control, int apduLength, byte[] r_APDU, ref int rByte)
         {
-
-            int result;
-            result = TransmitAPDU(APDU, (byte)ICC_Control, apduLength, r_APDU, ref rByte);
-            return result;
+            return TransmitAPDU(APDU, (byte)ICC_Control, apduLength, r_APDU, ref rByte);
         }
 
         public int Smt_Close()
         {
-            int result;
-            result = Close();
-            return result;
+            return Close();
         }
 
         public int Smt_Open()
         {
-            int result;
-            result = Open();
-            return result;
+            return Open();
         }
     }
 }
