@@ -61,7 +61,7 @@ Public Class FrmDetailPrint
     ''' sums.
     ''' </summary>
     Private Sub Print_MoveDetail()
-        Dim sPOPo As String = TxtCourse.Text
+        Dim sFilePath As String = TxtCourse.Text
         Dim sSQL As String
         Dim sTotalMemo As String = ""
         Dim PrintDB As SqlCeConnection = Nothing
@@ -74,7 +74,7 @@ Public Class FrmDetailPrint
         ' runs. The time stamp in the name is fixed when the report type is chosen, so exporting
         ' twice without reselecting overwrites the first file. The Detail folder must already
         ' exist, or StreamWriter throws.
-        WebFile = New StreamWriter(sPOPo, False, MyEncode)
+        WebFile = New StreamWriter(sFilePath, False, MyEncode)
         ' Row number shown in the first column. It starts at 1 and goes up once per row written.
         Dim i As Long = 1
 
@@ -82,7 +82,7 @@ Public Class FrmDetailPrint
         Dim piececnt As Integer = 0
         Dim qntcnt As Integer = 0
         '출력시작
-        sPOPo = TxtCourse.Text
+        sFilePath = TxtCourse.Text
         sTotalMemo = ""
         sTotalMemo += "<html>"
         sTotalMemo += "<head><title>" & Cmbgubun.Text & "</title></head>"
@@ -168,7 +168,7 @@ Public Class FrmDetailPrint
         WebFile.Close()
 
         ' The path and the message are joined with no space between them.
-        MessageBox.Show(sPOPo & "내보내기가 완료되었습니다.", "내보내기완료")
+        MessageBox.Show(sFilePath & "내보내기가 완료되었습니다.", "내보내기완료")
         '출력끝
     End Sub
 
@@ -177,14 +177,14 @@ Public Class FrmDetailPrint
     ''' price and amount are totalled.
     ''' </summary>
     Private Sub Print_OrderDetail()
-        Dim sPOPo As String = TxtCourse.Text
+        Dim sFilePath As String = TxtCourse.Text
         Dim sSQL As String
         Dim sTotalMemo As String = ""
         Dim PrintDB As SqlCeConnection = Nothing
         Dim PrintDR As SqlCeDataReader = Nothing
         Dim WebFile As StreamWriter
         Dim MyEncode As System.Text.Encoding = System.Text.Encoding.GetEncoding(949)
-        WebFile = New StreamWriter(sPOPo, False, MyEncode)
+        WebFile = New StreamWriter(sFilePath, False, MyEncode)
         Dim i As Long = 1
 
         Dim price, total, viewtotal, viewprice As Double
@@ -198,7 +198,7 @@ Public Class FrmDetailPrint
         viewpiceqnt = 0
         viewqnt = 0
         '출력시작
-        sPOPo = TxtCourse.Text
+        sFilePath = TxtCourse.Text
         sTotalMemo = ""
         sTotalMemo += "<html>"
         sTotalMemo += "<head><title>" & Cmbgubun.Text & "</title></head>"
@@ -291,7 +291,7 @@ Public Class FrmDetailPrint
         WebFile.Write(sTotalMemo.ToString)
         WebFile.Close()
 
-        MessageBox.Show(sPOPo & "내보내기가 완료되었습니다.", "내보내기완료")
+        MessageBox.Show(sFilePath & "내보내기가 완료되었습니다.", "내보내기완료")
         '출력끝
     End Sub
 
@@ -300,14 +300,14 @@ Public Class FrmDetailPrint
     ''' both tables share these columns.
     ''' </summary>
     Private Sub Print_ReceveDetail()
-        Dim sPOPo As String = TxtCourse.Text
+        Dim sFilePath As String = TxtCourse.Text
         Dim sSQL, sGubun As String
         Dim sTotalMemo As String = ""
         Dim PrintDB As SqlCeConnection = Nothing
         Dim PrintDR As SqlCeDataReader = Nothing
         Dim WebFile As StreamWriter
         Dim MyEncode As System.Text.Encoding = System.Text.Encoding.GetEncoding(949)
-        WebFile = New StreamWriter(sPOPo, False, MyEncode)
+        WebFile = New StreamWriter(sFilePath, False, MyEncode)
         Dim i As Long = 1
         ' sGubun is replaced only for type 1 or 5. A row of any other type shows the previous
         ' row's method, or 현금 for the first row.
@@ -320,7 +320,7 @@ Public Class FrmDetailPrint
 
         viewprice = 0
         '출력시작
-        sPOPo = TxtCourse.Text
+        sFilePath = TxtCourse.Text
         sTotalMemo = ""
         sTotalMemo += "<html>"
         sTotalMemo += "<head><title>" & Cmbgubun.Text & "</title></head>"
@@ -409,7 +409,7 @@ Public Class FrmDetailPrint
         WebFile.Write(sTotalMemo.ToString)
         WebFile.Close()
 
-        MessageBox.Show(sPOPo & "내보내기가 완료되었습니다.", "내보내기완료")
+        MessageBox.Show(sFilePath & "내보내기가 완료되었습니다.", "내보내기완료")
         '출력끝
     End Sub
 
@@ -418,14 +418,14 @@ Public Class FrmDetailPrint
     ''' totals quantities, unit prices, discounts and amounts.
     ''' </summary>
     Private Sub Print_SellBuyDetail()
-        Dim sPOPo As String = TxtCourse.Text
+        Dim sFilePath As String = TxtCourse.Text
         Dim sSQL, sGubun As String
         Dim sTotalMemo As String = ""
         Dim PrintDB As SqlCeConnection = Nothing
         Dim PrintDR As SqlCeDataReader = Nothing
         Dim WebFile As StreamWriter
         Dim MyEncode As System.Text.Encoding = System.Text.Encoding.GetEncoding(949)
-        WebFile = New StreamWriter(sPOPo, False, MyEncode)
+        WebFile = New StreamWriter(sFilePath, False, MyEncode)
         Dim i As Long = 1
         sGubun = "현금"
         Dim dcstr, total, price As Double
@@ -444,7 +444,7 @@ Public Class FrmDetailPrint
         viewtotal = 0
         viewprice = 0
         '출력시작
-        sPOPo = TxtCourse.Text
+        sFilePath = TxtCourse.Text
         sTotalMemo = ""
         sTotalMemo += "<html>"
         sTotalMemo += "<head><title>" & Cmbgubun.Text & "</title></head>"
@@ -541,7 +541,7 @@ Public Class FrmDetailPrint
         WebFile.Write(sTotalMemo.ToString)
         WebFile.Close()
 
-        MessageBox.Show(sPOPo & "내보내기가 완료되었습니다.", "내보내기완료")
+        MessageBox.Show(sFilePath & "내보내기가 완료되었습니다.", "내보내기완료")
         '출력끝
     End Sub
 

@@ -74,7 +74,7 @@ Public Class FrmInput
         txtCName.Text = name
     End Sub
 
-    Private Sub FrmSale_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmInput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.MinimizeBox = False
 
@@ -486,21 +486,19 @@ Public Class FrmInput
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim nStatus As Integer = 0
-        Dim struffer() As Byte
-        Dim ssg_prt_status As String = ""
-        Dim td_sortage_tb As Double
-        Dim sg_yang As String
-        Dim td_totaka As Double 'real
+        Dim bteCommand() As Byte
+        Dim dTotal As Double
+        Dim sLine As String
+        Dim dAmount As Double
         Dim i As Integer
-        Dim smsg As String = ""
 
 
         ' This three-byte control command is sent before anything is spooled.
-        struffer = New System.Byte(2) {}
-        struffer(0) = 27
-        struffer(1) = &H20
-        struffer(2) = &H0
-        nStatus = Control_Command(struffer, 3)
+        bteCommand = New System.Byte(2) {}
+        bteCommand(0) = 27
+        bteCommand(1) = &H20
+        bteCommand(2) = &H0
+        nStatus = Control_Command(bteCommand, 3)
         nStatus = Save_Spool(vbLf, 0, False)
 
         nStatus = Save_Spool("    영 수 증" & vbLf, 2, True)
@@ -510,8 +508,8 @@ Public Class FrmInput
         nStatus = Save_Spool("TEL:000-0000      담당자:홍길동 " & vbLf, 0, False)
         nStatus = Save_Spool("발행시간: " & Format(Now, "yyyy-MM-dd  hh:mm:ss") & vbLf, 0, False)
         nStatus = Save_Spool("--------------------------------" & vbLf, 0, False)
-        td_sortage_tb = 0
-        td_totaka = 0
+        dTotal = 0
+        dAmount = 0
         Dim sPprice As String      '단가
         Dim sPqty As String           '수량
         For i = 0 To Traderdt.Rows.Count - 1
@@ -522,19 +520,19 @@ Public Class FrmInput
             ' Each line amount is rounded to whole units before it is added to the total. For
             ' example, 2 × 1234.4 = 2468.8 formats as "2,469" and adds 2469, so the total equals
             ' the sum of the printed lines.
-            td_totaka = CDbl(Format(CDbl(sPqty) * CDbl(sPprice), "#,##0"))
-            td_sortage_tb = td_sortage_tb + CDbl(td_totaka)
+            dAmount = CDbl(Format(CDbl(sPqty) * CDbl(sPprice), "#,##0"))
+            dTotal = dTotal + dAmount
 
-            sg_yang = (DGTrade.Item(i, 1).ToString + "/" + DGTrade.Item(i, 2)).ToString.PadRight(10).Substring(0, 10)
-            sg_yang = sg_yang & New String(Convert.ToChar(" "), 20 - System.Text.Encoding.Default.GetByteCount(sg_yang))
+            sLine = (DGTrade.Item(i, 1).ToString + "/" + DGTrade.Item(i, 2)).ToString.PadRight(10).Substring(0, 10)
+            sLine = sLine & New String(Convert.ToChar(" "), 20 - System.Text.Encoding.Default.GetByteCount(sLine))
             ' 20 bytes of name, 3 of quantity and 9 of amount make 32 columns, the same width as
             ' the dash rule. PadLeft followed by Substring keeps only the leading characters, so a
             ' quantity of 1234 prints as 123.
-            nStatus = Save_Spool(sg_yang & sPqty.PadLeft(3).Substring(0, 3) & Format(td_totaka, "#,##0").PadLeft(9).Substring(0, 9) & vbLf, 0, False)
+            nStatus = Save_Spool(sLine & sPqty.PadLeft(3).Substring(0, 3) & Format(dAmount, "#,##0").PadLeft(9).Substring(0, 9) & vbLf, 0, False)
 
         Next
         nStatus = Save_Spool("--------------------------------" & vbLf, 0, False)
-        nStatus = Save_Spool("총합금액:" & Format(td_sortage_tb, "#,##0").PadLeft(20) & vbLf & vbLf & vbLf, 0, True)
+        nStatus = Save_Spool("총합금액:" & Format(dTotal, "#,##0").PadLeft(20) & vbLf & vbLf & vbLf, 0, True)
 
         ' Print_Spool decides whether the print succeeded. The byte count shown comes from the
         ' last Save_Spool call.
@@ -635,7 +633,7 @@ Public Class FrmInput
             Case -5
                 ssg_prt_status = "No response from printer"
         End Select
-        MessageBox.Show(ssg_prt_status.ToString())
+        MessageBox.Show(ssg_prt_status)
 
     End Sub
 
@@ -651,7 +649,7 @@ Public Class FrmInput
         Else
             ssg_prt_status = "Close failure"
         End If
-        MessageBox.Show(ssg_prt_status.ToString())
+        MessageBox.Show(ssg_prt_status)
 
     End Sub
 

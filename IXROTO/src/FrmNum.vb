@@ -1,15 +1,15 @@
 Public Class FrmNum
     Private Sub BtnNum1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum1.Click
-        TxtNum.Text = TxtNum.Text.ToString + "1"
+        TxtNum.Text = TxtNum.Text + "1"
     End Sub
 
     Private Sub BtnNum2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum2.Click
-        TxtNum.Text = TxtNum.Text.ToString + "2"
+        TxtNum.Text = TxtNum.Text + "2"
     End Sub
 
 
     Private Sub BtnNum3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum3.Click
-        TxtNum.Text = TxtNum.Text.ToString + "3"
+        TxtNum.Text = TxtNum.Text + "3"
     End Sub
 
     Private Sub FrmNum_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -22,35 +22,35 @@ Public Class FrmNum
     End Sub
 
     Private Sub BtnNum4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum4.Click
-        TxtNum.Text = TxtNum.Text.ToString + "4"
+        TxtNum.Text = TxtNum.Text + "4"
     End Sub
 
     Private Sub BtnNum5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum5.Click
-        TxtNum.Text = TxtNum.Text.ToString + "5"
+        TxtNum.Text = TxtNum.Text + "5"
     End Sub
 
     Private Sub BtnNum6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum6.Click
-        TxtNum.Text = TxtNum.Text.ToString + "6"
+        TxtNum.Text = TxtNum.Text + "6"
     End Sub
 
     Private Sub BtnNum7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum7.Click
-        TxtNum.Text = TxtNum.Text.ToString + "7"
+        TxtNum.Text = TxtNum.Text + "7"
     End Sub
 
     Private Sub BtnNum8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum8.Click
-        TxtNum.Text = TxtNum.Text.ToString + "8"
+        TxtNum.Text = TxtNum.Text + "8"
     End Sub
 
     Private Sub BtnNum9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum9.Click
-        TxtNum.Text = TxtNum.Text.ToString + "9"
+        TxtNum.Text = TxtNum.Text + "9"
     End Sub
 
     Private Sub BtnNum0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum0.Click
-        TxtNum.Text = TxtNum.Text.ToString + "0"
+        TxtNum.Text = TxtNum.Text + "0"
     End Sub
 
     Private Sub BtnNum00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNum00.Click
-        TxtNum.Text = TxtNum.Text.ToString + "00"
+        TxtNum.Text = TxtNum.Text + "00"
     End Sub
 
     Private Sub BtnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBack.Click
@@ -79,13 +79,13 @@ Public Class FrmNum
     End Sub
 
     Private Sub BtnNumZum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNumZum.Click
-        TxtNum.Text = TxtNum.Text.ToString + "."
+        TxtNum.Text = TxtNum.Text + "."
     End Sub
 
     Private Sub BtnMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMinus.Click
         ' Removes every minus and trailing space, then prefixes one, so repeated taps keep the
         ' value negative instead of toggling: "12" or "-12" gives "-12", and empty gives "-".
-        TxtNum.Text = "-" + RTrim(Replace(TxtNum.Text.ToString, "-", ""))
+        TxtNum.Text = "-" + RTrim(Replace(TxtNum.Text, "-", ""))
     End Sub
 
     Private Sub BtnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDel.Click

@@ -821,8 +821,8 @@ Partial Public Class FrmOptions
                     .NullText = ""
                 End With
                 '==========================================================
-                Dim TextColName2rrr As New DataGridTextBoxColumn
-                With TextColName2rrr
+                Dim TextColName10 As New DataGridTextBoxColumn
+                With TextColName10
                     .HeaderText = "pnorm"
                     .MappingName = "pnorm"
                     .Width = CInt(Int(100 * g_dMulty))
@@ -900,7 +900,7 @@ Partial Public Class FrmOptions
                 ts1.GridColumnStyles.Add(TextColName4)
                 ts1.GridColumnStyles.Add(TextColName8)
                 ts1.GridColumnStyles.Add(TextColName9)
-                ts1.GridColumnStyles.Add(TextColName2rrr)
+                ts1.GridColumnStyles.Add(TextColName10)
                 ts1.GridColumnStyles.Add(TextColName14)
                 ts1.GridColumnStyles.Add(TextColName13)
                 ts1.GridColumnStyles.Add(TextColName6)

@@ -48,35 +48,19 @@ Public Class FrmTalbevan_Print
 
     Private Sub Print_Pre_wTalbevan()
 
-        Dim cPrinter = New Printer()
-
         Dim cn As SqlCeConnection = Nothing
         Dim rs As SqlCeDataReader = Nothing
         Dim sSQL As String
-        Dim lResult As Long
         Dim i As Integer
-        Dim j As Integer
-        Dim k As Integer
-        Dim sFont As String
-        Dim lSpac As Integer
-        Dim sSpac, sLog, sData As String
-        Dim sDate As String
-        Dim sTime As String
         Dim sTmp As String
         sTmp = ""
-        Dim m As String
-        Dim h, lcount As Double
+        Dim h As Double
         Dim s1, s2, s3, s4, s5 As String
         Dim s6 As String
-        Dim dOSum, dSum, dSumD, dTemp As Double
-        Dim s8, s9, dOSumW, rs8, rs9 As String
-        Dim scode, scode1, scode2, dNamt1, dNamt2 As String
+        Dim dOSum As Double
+        Dim s8, s9, rs8, rs9 As String
         Dim dInputPrc As Double
         Dim dDiscRate As Double
-        Dim dColPos As Double
-        Dim sBuff As String = ""
-        Dim buffer(2) As Byte
-        Dim rsCustomer As SqlCeDataReader = Nothing
         Dim ln As String
         Dim hap As Double
 
@@ -161,17 +145,13 @@ Public Class FrmTalbevan_Print
             AddLog("=======================")
             AddLog("   상품명/규격           수량     단가   ")
             AddLog("-----------------------------------------")
-            Dim iBoxQty As Double
             Dim iLsQty As Double
             Dim iQty As Double
             Dim dCurnAmt As Double
             Dim dNorSum As Double
             Dim dBanSum As Double
-            Dim dDanga As Double
-            Dim dQutPrtYN As Boolean
 
 
-            Dim dTongSum As Double
             Dim sPrtDangaYN As String
             Dim sPrtQutyYN As String
             dCurnAmt = 0
@@ -210,7 +190,7 @@ Public Class FrmTalbevan_Print
 
                 dOSum += dCurnAmt
 
-                s1 = CStr(DGTrade.Item(i, COL_상품명).ToString + "/") + DGTrade.Item(i, COL_규격)
+                s1 = DGTrade.Item(i, COL_상품명).ToString + "/" + DGTrade.Item(i, COL_규격)
 
                 ' The options are compared as the exact strings "False" and "True". Any other
                 ' value, including a different case, falls to the other branch.
@@ -292,32 +272,17 @@ Public Class FrmTalbevan_Print
         Dim cn As SqlCeConnection = Nothing
         Dim rs As SqlCeDataReader = Nothing
         Dim sSQL As String
-        Dim lResult As Long
         Dim i As Integer
-        Dim j As Integer
-        Dim k As Integer
-        Dim sFont As String
-        Dim lSpac As Integer
-        Dim sSpac, sLog, sData As String
-        Dim sDate As String
-        Dim sTime As String
         Dim sTmp As String
         sTmp = ""
-        Dim m As String
-        Dim h, lcount As Double
+        Dim h As Double
         Dim s1, s2, s3, s4, s5 As String
         Dim s6 As String
-        Dim dOSum, dSum, dSumD, dTemp As Double
+        Dim dOSum As Double
         Dim s8, s9, sTmp9, sTmp8 As String
-        Dim scode, scode1, scode2, dNamt1, dNamt2 As String
         Dim dInputPrc As Double
         Dim dDiscRate As Double
-        Dim dColPos As Double
-        Dim sBuff As String = ""
-        Dim buffer(2) As Byte
-        Dim rsCustomer As SqlCeDataReader = Nothing
         Dim ln1 As String
-        Dim sBizNum As String
         Dim hap As Double
 
         Try
@@ -405,18 +370,13 @@ Public Class FrmTalbevan_Print
             cPrinter.Prt_PrintText("상품명/규격                     단가" & vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("바코드              수량        금액" + vbCrLf, TextStyle.Normal)
             cPrinter.Prt_PrintText("------------------------------------------" & vbCrLf, TextStyle.Normal)
-            Dim iBoxQty As Double
             Dim sBcode As String
             Dim iLsQty As Double
             Dim iQty As Double
             Dim dCurnAmt As Double
             Dim dNorSum As Double
             Dim dBanSum As Double
-            Dim dDanga As Double
-            Dim dQutPrtYN As Boolean
 
-            Dim dOSumW As String
-            Dim dTongSum As Double
             Dim sPrtDangaYN As String
             Dim sPrtQutyYN As String
             dCurnAmt = 0
@@ -448,7 +408,7 @@ Public Class FrmTalbevan_Print
 
                 dOSum += dCurnAmt
 
-                s1 = RPadi(CStr(DGTrade.Item(i, COL_상품명).ToString + "/") + DGTrade.Item(i, COL_규격), 17)
+                s1 = RPadi(DGTrade.Item(i, COL_상품명).ToString + "/" + DGTrade.Item(i, COL_규격), 17)
 
                 ' This must choose the same columns as the preview. Otherwise the printed receipt
                 ' will not match what the user approved on screen.

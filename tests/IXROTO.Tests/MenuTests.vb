@@ -1,4 +1,4 @@
-''' <summary>The screens' menus open the screen each item names (the places GAPS §2 gives them).</summary>
+''' <summary>The screens' menus open the screen each item names.</summary>
 <Collection("UI")>
 Public Class MenuTests
     Implements IDisposable
