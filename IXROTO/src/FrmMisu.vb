@@ -412,7 +412,7 @@ Public Class FrmMisu
             MessageBox.Show("출력할 데이터가 없습니다.")
             Exit Sub
         End If
-        iPrinter = Val(GetOptionValue("Printer", CStr(0)))
+        iPrinter = Val(GetOptionValue("Printer", "0"))
 
         ' Codes 1, 6, 7, 9 and 14 share the Bluebird routine, 10 and 11 the AT970 one, and 12 and
         ' 13 the STM7100 one.
@@ -716,7 +716,7 @@ Public Class FrmMisu
             MessageBox.Show("출력할 데이터가 없습니다.")
             Exit Sub
         End If
-        iPrinter = Val(GetOptionValue("Printer", CStr(0)))
+        iPrinter = Val(GetOptionValue("Printer", "0"))
 
         Select Case iPrinter
             Case 0 ' No Set

@@ -218,7 +218,7 @@ Public Class FrmTradeInfo
 
     Private Sub TradeSearch_del(ByVal code As String)
         If MessageBox.Show("정말로 삭제하시겠습니까", "삭제", _
-            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = 6 Then
+            MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             If Data_Del(m_tTbl, " " & m_code & " = '" & code.Replace("'", "''") & "'") Then
                 If Me.DGTradeSearch.VisibleRowCount > 0 Then dataset.Tables("TradeSearch").Rows(Me.DGTradeSearch.CurrentCell.RowNumber).Delete()
                 ' The grid shows its table anew after the current row went, or Mono's read-only

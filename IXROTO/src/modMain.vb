@@ -1953,7 +1953,7 @@ Module modMain
                 ' sColName is expected to be two characters. Example: "Col03=120" with sColName
                 ' "03" gives 120. Val reads the leading number of the value and gives 0 when there
                 ' is none.
-                If Right(arrColString(0).ToString, 2) = sColName Then
+                If Right(arrColString(0), 2) = sColName Then
                     ColWithIni = Val(arrColString(1))
                     Exit Do
                 End If
